@@ -1,0 +1,233 @@
+Imports System.Text
+Imports System.Security.Cryptography
+Imports System.IO
+Imports System.Runtime.InteropServices
+Imports System.Drawing.Imaging
+Namespace App
+Partial Public Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Angle360ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripComboBox1 As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Ru1erToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripTextBox1 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents NaviGAPToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NaviSPToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CaptureFolderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ScanQToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FffToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+
+    ''' <summary>
+    ''' End stops the process at once, so FormClosing and Closed events and pending Finally blocks
+    ''' do not run.
+    ''' </summary>
+    Private Sub ExitApplication()
+
+        End
+
+    End Sub
+    ''' <summary>
+    ''' Returns Base64 text; DecryptText with the same key string restores the original.
+    ''' </summary>
+    Public Shared Function EncryptText(ByVal DBtext As String, _
+                                      ByVal SKey As String) As String
+        Dim DB() As Byte
+        Dim Rijn As New DESCryptoServiceProvider
+        Dim key(), keyIV() As Byte
+        Dim ICT As ICryptoTransform
+        Dim mStream As New System.IO.MemoryStream()
+        Dim EStream As CryptoStream
+        ' convertie tekst naar byte array
+        DB = System.Text.Encoding.UTF8.GetBytes(DBtext)
+        ' converteer sleuteltekst naar byte array, en bepaal cryptografische sleutels
+        key = System.Text.Encoding.UTF8.GetBytes(SKey)
+        ' Only the length of the provider's generated Key and IV is used; both values are replaced
+        ' by bytes derived from the key text.
+        Rijn.Key = DeriveKeyBytes(key, Rijn.Key.Length)
+        Rijn.IV = DeriveKeyBytes(key, Rijn.IV.Length)
+
+        ICT = Rijn.CreateEncryptor
+
+        EStream = New CryptoStream(mStream, ICT, CryptoStreamMode.Write)
+
+        EStream.Write(DB, 0, DB.Length)
+        ' Writes the final padded block; reading mStream before this would lose the last block.
+        EStream.FlushFinalBlock()
+
+        keyIV = mStream.ToArray
+
+        EStream.Close()
+        mStream.Close()
+
+        Return Convert.ToBase64String(keyIV)
+
+    End Function
+    ''' <summary>
+    ''' Throws FormatException for text that is not Base64, and usually CryptographicException when
+    ''' the key differs from the one used to encrypt.
+    ''' </summary>
+    Public Shared Function DecryptText(ByVal sText As String, _
+                                             ByVal SKey As String) As String
+
+        Dim DB(), keyIV() As Byte
+        Dim Rijn As New DESCryptoServiceProvider
+        Dim key() As Byte
+        Dim ICT As ICryptoTransform
+        Dim DStream As CryptoStream
+
+        key = System.Text.Encoding.UTF8.GetBytes(SKey)
+
+        Rijn.Key = DeriveKeyBytes(key, Rijn.Key.Length)
+        Rijn.IV = DeriveKeyBytes(key, Rijn.IV.Length)
+
+        DB = Convert.FromBase64String(sText)
+        Dim mStream As New System.IO.MemoryStream(DB)
+
+        ICT = Rijn.CreateDecryptor
+
+        DStream = New CryptoStream(mStream, ICT, CryptoStreamMode.Read)
+
+        Dim sReader As New StreamReader(DStream, System.Text.Encoding.UTF8)
+
+        DecryptText = sReader.ReadToEnd
+
+        sReader.Close()
+        DStream.Close()
+        mStream.Close()
+
+    End Function
+    ''' <summary>
+    ''' Fits any key length to cLen bytes: shorter input is zero-padded, longer input is XOR-folded.
+    ''' </summary>
+    Private Shared Function DeriveKeyBytes(ByVal Buf() As Byte, _
+                                    ByVal cLen As Integer) As Byte()
+        Dim bRes(cLen - 1) As Byte
+        Dim Z, iPos As Integer
+
+        If Buf.Length <= cLen Then
+            For Z = 0 To Buf.Length - 1
+                bRes(Z) = Buf(Z)
+            Next
+        Else
+            ' With cLen 8 and a 10-byte key, bytes 8 and 9 fold into positions 0 and 1.
+            iPos = 0
+            For Z = 0 To Buf.Length - 1
+                bRes(iPos) = bRes(iPos) Xor Buf(Z)
+                iPos += 1
+                If iPos >= bRes.Length Then
+                    iPos = 0
+                End If
+            Next
+        End If
+
+        Return bRes
+    End Function
+
+    Private Sub LoadSavedSettings()
+        ' Runs only while _baseOffset is still 0, so later calls keep the values already set.
+        If _baseOffset = 0 Then
+            ' Label13.Text is the key, so it must already hold its text when this runs.
+            _baseOffset = CInt(DecryptText("GH5U95+7utM=", Label13.Text))
+            _captureIndex = CInt(DecryptText("se5e9L6zHRw=", Label13.Text))
+            ' CInt and CSng throw InvalidCastException if a decrypted value is not numeric.
+            _exponent = CSng(DecryptText("DNYCDXR8+t0=", Label13.Text))
+            _windowTitle = DecryptText("yivert4ZK/xo5mAjKAOmpA==", Label13.Text)
+        End If
+    End Sub
+
+
+    Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        Text = Application.ProductVersion.ToString
+
+        ' Overlays are positioned before the saved values are loaded.
+        Call PositionOverlays(Nothing, Nothing)
+        LoadSavedSettings()
+
+        TSComboBox1.SelectedItem = My.Settings.Power
+        ToolStripComboBox1.SelectedItem = "7"
+
+        ' The form sees key presses before the focused control does.
+        KeyPreview = True
+
+        RegisterHotKey(Handle, Keys.F9, 0, _hotKeyId2, _hotKeyHandle)
+        TextBox1.Text = ""
+        TextBox2.Text = ""
+        TextBox3.Text = ""
+        TextBox4.Text = ""
+        TextBox5.Text = CStr(100)
+
+
+        ToolStripTextBox1.Text = CStr(My.Settings.ruler)
+        _zoomFactor = 0.2777778F
+
+
+        ' These saved values replace the selections made above.
+        TSComboBox1.SelectedItem = My.Settings.Power
+        ToolStripComboBox1.SelectedItem = My.Settings.Spin
+        NaviGAPToolStripMenuItem.Checked = CBool(My.Settings.c1)
+        Ru1erToolStripMenuItem.Checked = CBool(My.Settings.c2)
+        GAPBoxToolStripMenuItem.Checked = CBool(My.Settings.c3)
+        Angle360ToolStripMenuItem.Checked = CBool(My.Settings.c4)
+        NaviSPToolStripMenuItem.Checked = CBool(My.Settings.c5)
+        RadioButton1.Checked = True
+        RadioButton2.Checked = False
+        RadioButton3.Checked = False
+
+
+        If CBool(My.Settings.c5) Then
+            Form2.Owner = Me
+            Form2.Show()
+            ' Showing an owned form moves focus to it; this returns focus to the main window.
+            Me.Activate()
+        Else
+            Form2.Close()
+        End If
+
+        If CBool(My.Settings.c1) OrElse CBool(My.Settings.c2) Then
+            Form4.Owner = Me
+            Form4.Show()
+            Me.Activate()
+        Else
+            Form4.Close()
+        End If
+
+        ' The timer starts only after the helper windows have been shown or closed.
+        Timer1.Start()
+
+
+        ' Load runs once per form, so each handler is attached a single time.
+        AddHandler NaviGAPToolStripMenuItem.Click, New EventHandler(AddressOf OnNaviGapToggled)
+        AddHandler Ru1erToolStripMenuItem.Click, New EventHandler(AddressOf OnRulerToggled)
+
+    End Sub
+End Class
+End Namespace
