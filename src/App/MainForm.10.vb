@@ -198,7 +198,7 @@ Partial Public Class MainForm
             If section <> SecondIndex Then '不是最后一个截面
                 ' The menu option changes both the sign of the arctangent and which projection
                 ' feeds angleTerm and scaleTerm.
-                If Not angle360ToolStripMenuItem.Checked Then
+                If Not _angle360MenuItem.Checked Then
                     angle = BaseAngle + ArcTangentDegrees(_gapDistance, level)
                     angleTerm = ProjectX(angle)
                     scaleTerm = ProjectY(angle)
@@ -262,7 +262,7 @@ Partial Public Class MainForm
                     _gapDistance = ForwardLookupSmall(_intermediateX, slopes, _gradientY) * scaleTerm
                     '换算相对气流角
                     If section <> SecondIndex Then '不是最后一个截面
-                        If Not angle360ToolStripMenuItem.Checked Then
+                        If Not _angle360MenuItem.Checked Then
                             angle = BaseAngle + ArcTangentDegrees(_gapDistance, level)
                             angleTerm = ProjectX(angle)
                             scaleTerm = ProjectY(angle)
@@ -293,7 +293,7 @@ Partial Public Class MainForm
                     _gapDistance = ForwardLookupSmall(_intermediateX, slopes, _gradientY) * scaleTerm
                     '换算相对气流角
                     If section <> SecondIndex Then '不是最后一个截面
-                        If Not angle360ToolStripMenuItem.Checked Then
+                        If Not _angle360MenuItem.Checked Then
                             angle = BaseAngle + ArcTangentDegrees(_gapDistance, level)
                             angleTerm = ProjectX(angle)
                             scaleTerm = ProjectY(angle)
@@ -330,7 +330,7 @@ Partial Public Class MainForm
                     _gapDistance = ForwardLookupSmall(_intermediateX, slopes, _gradientY) * scaleTerm
                     '换算相对气流角
                     If section <> SecondIndex Then '不是最后一个截面
-                        If Not angle360ToolStripMenuItem.Checked Then
+                        If Not _angle360MenuItem.Checked Then
                             angle = BaseAngle + ArcTangentDegrees(_gapDistance, level)
                             angleTerm = ProjectX(angle)
                             scaleTerm = ProjectY(angle)
@@ -362,7 +362,7 @@ Partial Public Class MainForm
                     _gapDistance = ForwardLookupSmall(_intermediateX, slopes, _gradientY) * scaleTerm
                     '换算相对气流角
                     If section <> SecondIndex Then '不是最后一个截面
-                        If Not angle360ToolStripMenuItem.Checked Then
+                        If Not _angle360MenuItem.Checked Then
                             angle = BaseAngle + ArcTangentDegrees(_gapDistance, level)
                             angleTerm = ProjectX(angle)
                             scaleTerm = ProjectY(angle)
@@ -570,7 +570,7 @@ Partial Public Class MainForm
     End Function
 
 
-    Private Sub OnTick(ByVal sender As Object, ByVal e As System.EventArgs) Handles timer1.Tick
+    Private Sub OnTick(ByVal sender As Object, ByVal e As System.EventArgs) Handles _refreshTimer.Tick
         ' The overlays are repositioned on every tick, and Nothing is passed because the handler
         ' ignores its arguments here.
         PositionOverlays(Nothing, Nothing)
@@ -578,9 +578,18 @@ Partial Public Class MainForm
         ' The caption is restored on every fifth tick, so a status message stays visible for five
         ' timer intervals.
         If _endY = 5 Then
-            groupBox1.Text = "Situation"
+            _groupOne.Text = "Situation"
             _endY = 0
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Puts the overlays where the stored offsets say: AdjustX1/AdjustY1 moves both, the X2/Y2 and
+    ''' X4/Y4 pairs move Form2 and Form4 alone.
+    ''' </summary>
+    Private Sub PositionOverlays(ByVal sender As Object, ByVal e As System.EventArgs)
+        FormRegistry.Forms.Form2.Location = New Point(AppHost.Settings.AdjustX1 + AppHost.Settings.AdjustX2, AppHost.Settings.AdjustY1 + AppHost.Settings.AdjustY2)
+        FormRegistry.Forms.Form4.Location = New Point(AppHost.Settings.AdjustX1 + AppHost.Settings.AdjustX4, AppHost.Settings.AdjustY1 + AppHost.Settings.AdjustY4)
     End Sub
 
 End Class

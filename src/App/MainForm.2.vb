@@ -154,12 +154,12 @@ Partial Public Class MainForm
     Private Sub LoadSavedSettings()
         ' Runs only while _baseOffset is still 0, so later calls keep the values already set.
         If _baseOffset = 0 Then
-            ' Label13.Text is the key, so it must already hold its text when this runs.
-            _baseOffset = CInt(DecryptText("GH5U95+7utM=", Label13.Text))
-            _captureIndex = CInt(DecryptText("se5e9L6zHRw=", Label13.Text))
+            ' _labelThirteen.Text is the key, so it must already hold its text when this runs.
+            _baseOffset = CInt(DecryptText("GH5U95+7utM=", _labelThirteen.Text))
+            _captureIndex = CInt(DecryptText("se5e9L6zHRw=", _labelThirteen.Text))
             ' CInt and CSng throw InvalidCastException if a decrypted value is not numeric.
-            _exponent = CSng(DecryptText("DNYCDXR8+t0=", Label13.Text))
-            _windowTitle = DecryptText("yivert4ZK/xo5mAjKAOmpA==", Label13.Text)
+            _exponent = CSng(DecryptText("DNYCDXR8+t0=", _labelThirteen.Text))
+            _windowTitle = DecryptText("yivert4ZK/xo5mAjKAOmpA==", _labelThirteen.Text)
         End If
     End Sub
 
@@ -172,38 +172,38 @@ Partial Public Class MainForm
         Call PositionOverlays(Nothing, Nothing)
         LoadSavedSettings()
 
-        TSComboBox1.SelectedItem = My.Settings.Power
-        ToolStripComboBox1.SelectedItem = "7"
+        _modeComboBox.SelectedItem = AppHost.Settings.Power
+        _zoomComboBox.SelectedItem = "7"
 
         ' The form sees key presses before the focused control does.
         KeyPreview = True
 
-        RegisterHotKey(Handle, Keys.F9, 0, _hotKeyId2, _hotKeyHandle)
-        TextBox1.Text = ""
-        TextBox2.Text = ""
-        TextBox3.Text = ""
-        TextBox4.Text = ""
-        TextBox5.Text = CStr(100)
+        RegisterHotKey(Handle, _hotKeyId2, 0, Keys.F9)
+        _textBoxOne.Text = ""
+        _textBoxTwo.Text = ""
+        _textBoxThree.Text = ""
+        _textBoxFour.Text = ""
+        _textBoxFive.Text = CStr(100)
 
 
-        ToolStripTextBox1.Text = CStr(My.Settings.ruler)
+        _distanceTextBox.Text = CStr(AppHost.Settings.ruler)
         _zoomFactor = 0.2777778F
 
 
         ' These saved values replace the selections made above.
-        TSComboBox1.SelectedItem = My.Settings.Power
-        ToolStripComboBox1.SelectedItem = My.Settings.Spin
-        NaviGAPToolStripMenuItem.Checked = CBool(My.Settings.c1)
-        Ru1erToolStripMenuItem.Checked = CBool(My.Settings.c2)
-        GAPBoxToolStripMenuItem.Checked = CBool(My.Settings.c3)
-        Angle360ToolStripMenuItem.Checked = CBool(My.Settings.c4)
-        NaviSPToolStripMenuItem.Checked = CBool(My.Settings.c5)
-        RadioButton1.Checked = True
-        RadioButton2.Checked = False
-        RadioButton3.Checked = False
+        _modeComboBox.SelectedItem = AppHost.Settings.Power
+        _zoomComboBox.SelectedItem = AppHost.Settings.Spin
+        _naviGapMenuItem.Checked = CBool(AppHost.Settings.c1)
+        _rulerMenuItem.Checked = CBool(AppHost.Settings.c2)
+        _gapBoxMenuItem.Checked = CBool(AppHost.Settings.c3)
+        _angle360MenuItem.Checked = CBool(AppHost.Settings.c4)
+        _naviSpMenuItem.Checked = CBool(AppHost.Settings.c5)
+        _rotationRadioOne.Checked = True
+        _rotationRadioTwo.Checked = False
+        _radioButton3.Checked = False
 
 
-        If CBool(My.Settings.c5) Then
+        If CBool(AppHost.Settings.c5) Then
             Form2.Owner = Me
             Form2.Show()
             ' Showing an owned form moves focus to it; this returns focus to the main window.
@@ -212,22 +212,39 @@ Partial Public Class MainForm
             Form2.Close()
         End If
 
-        If CBool(My.Settings.c1) OrElse CBool(My.Settings.c2) Then
+        ShowOrCloseForm4()
+
+        ' The timer starts only after the helper windows have been shown or closed.
+        _refreshTimer.Start()
+
+
+        ' Load runs once per form, so each handler is attached a single time.
+        AddHandler _naviGapMenuItem.Click, New EventHandler(AddressOf OnNaviGapToggled)
+        AddHandler _rulerMenuItem.Click, New EventHandler(AddressOf OnRulerToggled)
+
+    End Sub
+
+    ''' <summary>
+    ''' Form4 stands, owned by this window, while NaviGAP or Ruler is on; Load and both toggles apply it.
+    ''' </summary>
+    Private Sub ShowOrCloseForm4()
+        If CBool(AppHost.Settings.c1) OrElse CBool(AppHost.Settings.c2) Then
             Form4.Owner = Me
             Form4.Show()
             Me.Activate()
         Else
             Form4.Close()
         End If
+    End Sub
 
-        ' The timer starts only after the helper windows have been shown or closed.
-        Timer1.Start()
+    Private Sub OnNaviGapToggled(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        AppHost.Settings.c1 = CStr(_naviGapMenuItem.Checked)
+        ShowOrCloseForm4()
+    End Sub
 
-
-        ' Load runs once per form, so each handler is attached a single time.
-        AddHandler NaviGAPToolStripMenuItem.Click, New EventHandler(AddressOf OnNaviGapToggled)
-        AddHandler Ru1erToolStripMenuItem.Click, New EventHandler(AddressOf OnRulerToggled)
-
+    Private Sub OnRulerToggled(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        AppHost.Settings.c2 = CStr(_rulerMenuItem.Checked)
+        ShowOrCloseForm4()
     End Sub
 End Class
 End Namespace

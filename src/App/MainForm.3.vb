@@ -76,13 +76,13 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SelectTextBox1Contents(ByVal sender As Object, ByVal e As System.EventArgs) Handles textBox1.Click, textBox1.Enter
+    Private Sub SelectTextBox1Contents(ByVal sender As Object, ByVal e As System.EventArgs) Handles _textBoxOne.Click, _textBoxOne.Enter
         ' Selecting on Click as well as Enter means a mouse click also selects the whole contents,
         ' so typing replaces the value.
-        textBox1.SelectAll()
+        _textBoxOne.SelectAll()
     End Sub
 
-    Private Sub FilterTextBox1KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles textBox1.KeyPress
+    Private Sub FilterTextBox1KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles _textBoxOne.KeyPress
 
         If e.KeyChar = Chr(13) Then 'if is carriage return
             ' Enter moves focus to the next tab stop and wraps after the last control. Chr(13) is
@@ -101,18 +101,18 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SelectTextBox2Contents(ByVal sender As Object, ByVal e As System.EventArgs) Handles textBox2.Click, textBox2.Enter
-        textBox2.SelectAll()
+    Private Sub SelectTextBox2Contents(ByVal sender As Object, ByVal e As System.EventArgs) Handles _textBoxTwo.Click, _textBoxTwo.Enter
+        _textBoxTwo.SelectAll()
     End Sub
 
-    Private Sub FilterTextBox2KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles textBox2.KeyPress
+    Private Sub FilterTextBox2KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles _textBoxTwo.KeyPress
 
         If e.KeyChar = Chr(13) Then 'if is carriage return
             SelectNextControl(CType(sender, Control), True, True, True, True)
             e.Handled = True 'disables the original keypress
         End If
 
-        ' Same filter as textBox1: only control characters, '-', '.' and digits get through.
+        ' Same filter as _textBoxOne: only control characters, '-', '.' and digits get through.
         If e.KeyChar >= Chr(32) And e.KeyChar < Chr(45) Or e.KeyChar > Chr(57) Or e.KeyChar = Chr(47) Then
             Beep()
             e.Handled = True

@@ -33,6 +33,419 @@ Partial Class MainForm
     'Windows フォーム デザイナで必要です。
     Private _components As System.ComponentModel.IContainer
 
+    'メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me._components = New System.ComponentModel.Container()
+        Me._groupOne = New System.Windows.Forms.GroupBox()
+        Me._labelOne = New System.Windows.Forms.Label()
+        Me._textBoxOne = New System.Windows.Forms.TextBox()
+        Me._labelTwo = New System.Windows.Forms.Label()
+        Me._textBoxTwo = New System.Windows.Forms.TextBox()
+        Me._labelThree = New System.Windows.Forms.Label()
+        Me._textBoxThree = New System.Windows.Forms.TextBox()
+        Me._labelFour = New System.Windows.Forms.Label()
+        Me._textBoxFour = New System.Windows.Forms.TextBox()
+        Me._labelFive = New System.Windows.Forms.Label()
+        Me._textBoxFive = New System.Windows.Forms.TextBox()
+        Me._unitsGroup = New System.Windows.Forms.GroupBox()
+        Me._rotationRadioOne = New System.Windows.Forms.RadioButton()
+        Me._rotationRadioTwo = New System.Windows.Forms.RadioButton()
+        Me._radioButton3 = New System.Windows.Forms.RadioButton()
+        Me._groupBox4 = New System.Windows.Forms.GroupBox()
+        Me._labelSix = New System.Windows.Forms.Label()
+        Me._labelSeven = New System.Windows.Forms.Label()
+        Me._labelEight = New System.Windows.Forms.Label()
+        Me._labelNine = New System.Windows.Forms.Label()
+        Me._labelTen = New System.Windows.Forms.Label()
+        Me._labelEleven = New System.Windows.Forms.Label()
+        Me._labelTwelve = New System.Windows.Forms.Label()
+        Me._labelFourteen = New System.Windows.Forms.Label()
+        Me._labelFifteen = New System.Windows.Forms.Label()
+        Me._labelThirteen = New System.Windows.Forms.Label()
+        Me._pictureBox1 = New System.Windows.Forms.PictureBox()
+        Me._rulerContextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
+        Me._modeComboBox = New System.Windows.Forms.ToolStripComboBox()
+        Me._zoomComboBox = New System.Windows.Forms.ToolStripComboBox()
+        Me._menuSeparatorOne = New System.Windows.Forms.ToolStripSeparator()
+        Me._rulerMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._distanceTextBox = New System.Windows.Forms.ToolStripTextBox()
+        Me._menuSeparatorTwo = New System.Windows.Forms.ToolStripSeparator()
+        Me._naviGapMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._naviSpMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._gapBoxMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._angle360MenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._menuSeparatorThree = New System.Windows.Forms.ToolStripSeparator()
+        Me._captureFolderMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._scanQueueMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._fffMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._refreshTimer = New System.Windows.Forms.Timer(Me._components)
+        Me._groupOne.SuspendLayout()
+        Me._unitsGroup.SuspendLayout()
+        Me._groupBox4.SuspendLayout()
+        Me._rulerContextMenu.SuspendLayout()
+        CType(Me._pictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        '_groupOne
+        '
+        Me._groupOne.Controls.Add(Me._labelOne)
+        Me._groupOne.Controls.Add(Me._textBoxOne)
+        Me._groupOne.Controls.Add(Me._labelTwo)
+        Me._groupOne.Controls.Add(Me._textBoxTwo)
+        Me._groupOne.Controls.Add(Me._labelThree)
+        Me._groupOne.Controls.Add(Me._textBoxThree)
+        Me._groupOne.Controls.Add(Me._labelFour)
+        Me._groupOne.Controls.Add(Me._textBoxFour)
+        Me._groupOne.Controls.Add(Me._labelFive)
+        Me._groupOne.Controls.Add(Me._textBoxFive)
+        Me._groupOne.Location = New System.Drawing.Point(12, 12)
+        Me._groupOne.Name = "_groupOne"
+        Me._groupOne.Size = New System.Drawing.Size(270, 160)
+        Me._groupOne.TabIndex = 0
+        Me._groupOne.TabStop = False
+        Me._groupOne.Text = "Situation"
+        '
+        '_labelOne
+        '
+        Me._labelOne.AutoSize = True
+        Me._labelOne.Location = New System.Drawing.Point(6, 26)
+        Me._labelOne.Name = "_labelOne"
+        Me._labelOne.Size = New System.Drawing.Size(90, 12)
+        Me._labelOne.TabIndex = 6
+        Me._labelOne.Text = "First input"
+        '
+        '_textBoxOne
+        '
+        Me._textBoxOne.Location = New System.Drawing.Point(110, 22)
+        Me._textBoxOne.Name = "_textBoxOne"
+        Me._textBoxOne.Size = New System.Drawing.Size(150, 19)
+        Me._textBoxOne.TabIndex = 1
+        '
+        '_labelTwo
+        '
+        Me._labelTwo.AutoSize = True
+        Me._labelTwo.Location = New System.Drawing.Point(6, 52)
+        Me._labelTwo.Name = "_labelTwo"
+        Me._labelTwo.Size = New System.Drawing.Size(90, 12)
+        Me._labelTwo.TabIndex = 7
+        Me._labelTwo.Text = "Base angle"
+        '
+        '_textBoxTwo
+        '
+        Me._textBoxTwo.Location = New System.Drawing.Point(110, 48)
+        Me._textBoxTwo.Name = "_textBoxTwo"
+        Me._textBoxTwo.Size = New System.Drawing.Size(150, 19)
+        Me._textBoxTwo.TabIndex = 2
+        '
+        '_labelThree
+        '
+        Me._labelThree.AutoSize = True
+        Me._labelThree.Location = New System.Drawing.Point(6, 78)
+        Me._labelThree.Name = "_labelThree"
+        Me._labelThree.Size = New System.Drawing.Size(90, 12)
+        Me._labelThree.TabIndex = 8
+        Me._labelThree.Text = "Start value"
+        '
+        '_textBoxThree
+        '
+        Me._textBoxThree.Location = New System.Drawing.Point(110, 74)
+        Me._textBoxThree.Name = "_textBoxThree"
+        Me._textBoxThree.Size = New System.Drawing.Size(150, 19)
+        Me._textBoxThree.TabIndex = 3
+        '
+        '_labelFour
+        '
+        Me._labelFour.AutoSize = True
+        Me._labelFour.Location = New System.Drawing.Point(6, 104)
+        Me._labelFour.Name = "_labelFour"
+        Me._labelFour.Size = New System.Drawing.Size(90, 12)
+        Me._labelFour.TabIndex = 9
+        Me._labelFour.Text = "Fourth input"
+        '
+        '_textBoxFour
+        '
+        Me._textBoxFour.Location = New System.Drawing.Point(110, 100)
+        Me._textBoxFour.Name = "_textBoxFour"
+        Me._textBoxFour.Size = New System.Drawing.Size(150, 19)
+        Me._textBoxFour.TabIndex = 4
+        '
+        '_labelFive
+        '
+        Me._labelFive.AutoSize = True
+        Me._labelFive.Location = New System.Drawing.Point(6, 130)
+        Me._labelFive.Name = "_labelFive"
+        Me._labelFive.Size = New System.Drawing.Size(90, 12)
+        Me._labelFive.TabIndex = 10
+        Me._labelFive.Text = "Level %"
+        '
+        '_textBoxFive
+        '
+        Me._textBoxFive.Location = New System.Drawing.Point(110, 126)
+        Me._textBoxFive.Name = "_textBoxFive"
+        Me._textBoxFive.Size = New System.Drawing.Size(150, 19)
+        Me._textBoxFive.TabIndex = 5
+        '
+        '_unitsGroup
+        '
+        Me._unitsGroup.Controls.Add(Me._rotationRadioOne)
+        Me._unitsGroup.Controls.Add(Me._rotationRadioTwo)
+        Me._unitsGroup.Controls.Add(Me._radioButton3)
+        Me._unitsGroup.Location = New System.Drawing.Point(12, 178)
+        Me._unitsGroup.Name = "_unitsGroup"
+        Me._unitsGroup.Size = New System.Drawing.Size(270, 44)
+        Me._unitsGroup.TabIndex = 1
+        Me._unitsGroup.TabStop = False
+        '
+        '_rotationRadioOne
+        '
+        Me._rotationRadioOne.AutoSize = True
+        Me._rotationRadioOne.Location = New System.Drawing.Point(12, 18)
+        Me._rotationRadioOne.Name = "_rotationRadioOne"
+        Me._rotationRadioOne.Size = New System.Drawing.Size(40, 16)
+        Me._rotationRadioOne.TabIndex = 0
+        Me._rotationRadioOne.Text = "1"
+        Me._rotationRadioOne.UseVisualStyleBackColor = True
+        '
+        '_rotationRadioTwo
+        '
+        Me._rotationRadioTwo.AutoSize = True
+        Me._rotationRadioTwo.Location = New System.Drawing.Point(92, 18)
+        Me._rotationRadioTwo.Name = "_rotationRadioTwo"
+        Me._rotationRadioTwo.Size = New System.Drawing.Size(40, 16)
+        Me._rotationRadioTwo.TabIndex = 1
+        Me._rotationRadioTwo.Text = "2"
+        Me._rotationRadioTwo.UseVisualStyleBackColor = True
+        '
+        '_radioButton3
+        '
+        Me._radioButton3.AutoSize = True
+        Me._radioButton3.Location = New System.Drawing.Point(172, 18)
+        Me._radioButton3.Name = "_radioButton3"
+        Me._radioButton3.Size = New System.Drawing.Size(40, 16)
+        Me._radioButton3.TabIndex = 2
+        Me._radioButton3.Text = "3"
+        Me._radioButton3.UseVisualStyleBackColor = True
+        '
+        '_groupBox4
+        '
+        Me._groupBox4.Controls.Add(Me._labelSix)
+        Me._groupBox4.Controls.Add(Me._labelSeven)
+        Me._groupBox4.Controls.Add(Me._labelEight)
+        Me._groupBox4.Controls.Add(Me._labelNine)
+        Me._groupBox4.Controls.Add(Me._labelTen)
+        Me._groupBox4.Controls.Add(Me._labelEleven)
+        Me._groupBox4.Controls.Add(Me._labelTwelve)
+        Me._groupBox4.Controls.Add(Me._labelFourteen)
+        Me._groupBox4.Controls.Add(Me._labelFifteen)
+        Me._groupBox4.Location = New System.Drawing.Point(12, 228)
+        Me._groupBox4.Name = "_groupBox4"
+        Me._groupBox4.Size = New System.Drawing.Size(270, 190)
+        Me._groupBox4.TabIndex = 2
+        Me._groupBox4.TabStop = False
+        Me._groupBox4.Text = "Results"
+        '
+        '_labelSix
+        '
+        Me._labelSix.Location = New System.Drawing.Point(6, 18)
+        Me._labelSix.Name = "_labelSix"
+        Me._labelSix.Size = New System.Drawing.Size(258, 16)
+        Me._labelSix.TabIndex = 0
+        '
+        '_labelSeven
+        '
+        Me._labelSeven.Location = New System.Drawing.Point(6, 36)
+        Me._labelSeven.Name = "_labelSeven"
+        Me._labelSeven.Size = New System.Drawing.Size(258, 16)
+        Me._labelSeven.TabIndex = 1
+        '
+        '_labelEight
+        '
+        Me._labelEight.Location = New System.Drawing.Point(6, 54)
+        Me._labelEight.Name = "_labelEight"
+        Me._labelEight.Size = New System.Drawing.Size(258, 16)
+        Me._labelEight.TabIndex = 2
+        '
+        '_labelNine
+        '
+        Me._labelNine.Location = New System.Drawing.Point(6, 72)
+        Me._labelNine.Name = "_labelNine"
+        Me._labelNine.Size = New System.Drawing.Size(258, 16)
+        Me._labelNine.TabIndex = 3
+        '
+        '_labelTen
+        '
+        Me._labelTen.Location = New System.Drawing.Point(6, 90)
+        Me._labelTen.Name = "_labelTen"
+        Me._labelTen.Size = New System.Drawing.Size(258, 16)
+        Me._labelTen.TabIndex = 4
+        '
+        '_labelEleven
+        '
+        Me._labelEleven.Location = New System.Drawing.Point(6, 108)
+        Me._labelEleven.Name = "_labelEleven"
+        Me._labelEleven.Size = New System.Drawing.Size(258, 16)
+        Me._labelEleven.TabIndex = 5
+        '
+        '_labelTwelve
+        '
+        Me._labelTwelve.Location = New System.Drawing.Point(6, 126)
+        Me._labelTwelve.Name = "_labelTwelve"
+        Me._labelTwelve.Size = New System.Drawing.Size(258, 16)
+        Me._labelTwelve.TabIndex = 6
+        '
+        '_labelFourteen
+        '
+        Me._labelFourteen.Location = New System.Drawing.Point(6, 144)
+        Me._labelFourteen.Name = "_labelFourteen"
+        Me._labelFourteen.Size = New System.Drawing.Size(258, 16)
+        Me._labelFourteen.TabIndex = 7
+        '
+        '_labelFifteen
+        '
+        Me._labelFifteen.Location = New System.Drawing.Point(6, 162)
+        Me._labelFifteen.Name = "_labelFifteen"
+        Me._labelFifteen.Size = New System.Drawing.Size(258, 16)
+        Me._labelFifteen.TabIndex = 8
+        '
+        '_labelThirteen
+        '
+        Me._labelThirteen.AutoSize = True
+        Me._labelThirteen.Location = New System.Drawing.Point(12, 424)
+        Me._labelThirteen.Name = "_labelThirteen"
+        Me._labelThirteen.Size = New System.Drawing.Size(48, 12)
+        Me._labelThirteen.TabIndex = 3
+        Me._labelThirteen.Text = "Label13"
+        '
+        '_pictureBox1
+        '
+        Me._pictureBox1.Location = New System.Drawing.Point(200, 424)
+        Me._pictureBox1.Name = "_pictureBox1"
+        Me._pictureBox1.Size = New System.Drawing.Size(82, 20)
+        Me._pictureBox1.TabStop = False
+        '
+        '_rulerContextMenu
+        '
+        Me._rulerContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._modeComboBox, Me._zoomComboBox, Me._menuSeparatorOne, Me._rulerMenuItem, Me._distanceTextBox, Me._menuSeparatorTwo, Me._naviGapMenuItem, Me._naviSpMenuItem, Me._gapBoxMenuItem, Me._angle360MenuItem, Me._menuSeparatorThree, Me._captureFolderMenuItem, Me._scanQueueMenuItem, Me._fffMenuItem})
+        Me._rulerContextMenu.Name = "_rulerContextMenu"
+        Me._rulerContextMenu.Size = New System.Drawing.Size(181, 300)
+        '
+        '_modeComboBox
+        '
+        Me._modeComboBox.Items.AddRange(New Object() {"25", "26", "27", "28", "29", "30", "31", "32", "33", "34", "35", "36", "37", "38", "39", "40"})
+        Me._modeComboBox.Name = "_modeComboBox"
+        Me._modeComboBox.Size = New System.Drawing.Size(121, 20)
+        '
+        '_zoomComboBox
+        '
+        Me._zoomComboBox.Items.AddRange(New Object() {"1", "2", "3", "4", "5", "6", "7", "8", "9"})
+        Me._zoomComboBox.Name = "_zoomComboBox"
+        Me._zoomComboBox.Size = New System.Drawing.Size(121, 20)
+        '
+        '_menuSeparatorOne
+        '
+        Me._menuSeparatorOne.Name = "_menuSeparatorOne"
+        Me._menuSeparatorOne.Size = New System.Drawing.Size(177, 6)
+        '
+        '_rulerMenuItem
+        '
+        Me._rulerMenuItem.CheckOnClick = True
+        Me._rulerMenuItem.Name = "_rulerMenuItem"
+        Me._rulerMenuItem.Size = New System.Drawing.Size(180, 22)
+        Me._rulerMenuItem.Text = "Ruler"
+        '
+        '_distanceTextBox
+        '
+        Me._distanceTextBox.Name = "_distanceTextBox"
+        Me._distanceTextBox.Size = New System.Drawing.Size(100, 19)
+        '
+        '_menuSeparatorTwo
+        '
+        Me._menuSeparatorTwo.Name = "_menuSeparatorTwo"
+        Me._menuSeparatorTwo.Size = New System.Drawing.Size(177, 6)
+        '
+        '_naviGapMenuItem
+        '
+        Me._naviGapMenuItem.CheckOnClick = True
+        Me._naviGapMenuItem.Name = "_naviGapMenuItem"
+        Me._naviGapMenuItem.Size = New System.Drawing.Size(180, 22)
+        Me._naviGapMenuItem.Text = "NaviGAP"
+        '
+        '_naviSpMenuItem
+        '
+        Me._naviSpMenuItem.CheckOnClick = True
+        Me._naviSpMenuItem.Name = "_naviSpMenuItem"
+        Me._naviSpMenuItem.Size = New System.Drawing.Size(180, 22)
+        Me._naviSpMenuItem.Text = "NaviSP"
+        '
+        '_gapBoxMenuItem
+        '
+        Me._gapBoxMenuItem.CheckOnClick = True
+        Me._gapBoxMenuItem.Name = "_gapBoxMenuItem"
+        Me._gapBoxMenuItem.Size = New System.Drawing.Size(180, 22)
+        Me._gapBoxMenuItem.Text = "GAPBox"
+        '
+        '_angle360MenuItem
+        '
+        Me._angle360MenuItem.CheckOnClick = True
+        Me._angle360MenuItem.Name = "_angle360MenuItem"
+        Me._angle360MenuItem.Size = New System.Drawing.Size(180, 22)
+        Me._angle360MenuItem.Text = "Angle 360"
+        '
+        '_menuSeparatorThree
+        '
+        Me._menuSeparatorThree.Name = "_menuSeparatorThree"
+        Me._menuSeparatorThree.Size = New System.Drawing.Size(177, 6)
+        '
+        '_captureFolderMenuItem
+        '
+        Me._captureFolderMenuItem.Name = "_captureFolderMenuItem"
+        Me._captureFolderMenuItem.Size = New System.Drawing.Size(180, 22)
+        Me._captureFolderMenuItem.Text = "Capture folder"
+        '
+        '_scanQueueMenuItem
+        '
+        Me._scanQueueMenuItem.Name = "_scanQueueMenuItem"
+        Me._scanQueueMenuItem.Size = New System.Drawing.Size(180, 22)
+        Me._scanQueueMenuItem.Text = "ScanQ"
+        '
+        '_fffMenuItem
+        '
+        Me._fffMenuItem.Name = "_fffMenuItem"
+        Me._fffMenuItem.Size = New System.Drawing.Size(180, 22)
+        Me._fffMenuItem.Text = "fff"
+        '
+        '_refreshTimer
+        '
+        Me._refreshTimer.Interval = 100
+        '
+        'MainForm
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(294, 452)
+        Me.ContextMenuStrip = Me._rulerContextMenu
+        Me.Controls.Add(Me._pictureBox1)
+        Me.Controls.Add(Me._labelThirteen)
+        Me.Controls.Add(Me._groupBox4)
+        Me.Controls.Add(Me._unitsGroup)
+        Me.Controls.Add(Me._groupOne)
+        Me.Name = "MainForm"
+        Me.Text = "MainForm"
+        Me._groupOne.ResumeLayout(False)
+        Me._groupOne.PerformLayout()
+        Me._unitsGroup.ResumeLayout(False)
+        Me._unitsGroup.PerformLayout()
+        Me._groupBox4.ResumeLayout(False)
+        Me._groupBox4.PerformLayout()
+        Me._rulerContextMenu.ResumeLayout(False)
+        Me._rulerContextMenu.PerformLayout()
+        CType(Me._pictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
     Friend WithEvents _menuSeparatorThree As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _pictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents _modeComboBox As System.Windows.Forms.ToolStripComboBox
@@ -113,6 +526,20 @@ Partial Class MainForm
     ''' Client coordinates always start at 0,0, so right and bottom are the client width and height.
     ''' </summary>
     Private Declare Auto Function GetClientRect Lib "user32.dll" (ByVal hWnd As IntPtr, ByRef lpRect As ClientBounds) As Boolean
+
+    <StructLayout(LayoutKind.Sequential)> Private Structure WindowBounds
+        Public Left As Integer
+        Public Top As Integer
+        Public Right As Integer
+        Public Bottom As Integer
+    End Structure
+
+    <StructLayout(LayoutKind.Sequential)> Private Structure ClientBounds
+        Public Left As Integer
+        Public Top As Integer
+        Public Right As Integer
+        Public Bottom As Integer
+    End Structure
 
 #End Region
 
