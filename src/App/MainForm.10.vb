@@ -569,6 +569,40 @@ Partial Public Class MainForm
         End If
     End Function
 
+    ''' <summary>
+    ''' Reads the five input boxes and the Power box, runs the five models in turn and writes each
+    ''' one's result into its own Results label.
+    ''' </summary>
+    Private Sub OnInputChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _textBoxOne.TextChanged, _textBoxTwo.TextChanged, _textBoxThree.TextChanged, _textBoxFour.TextChanged, _textBoxFive.TextChanged, _modeComboBox.SelectedIndexChanged
+        AppHost.Settings.Power = _modeComboBox.Text
+        FirstInput = ParseNumberOrZero(_textBoxOne.Text)
+        BaseAngle = ParseNumberOrZero(_textBoxTwo.Text)
+        StartValue = ParseNumberOrZero(_textBoxThree.Text)
+        FourthInput = ParseNumberOrZero(_textBoxFour.Text)
+        _currentLevel = ParseNumberOrZero(_textBoxFive.Text)
+        ' The first section's terms, set as the section loop sets them for the next section.
+        If Not _angle360MenuItem.Checked Then
+            InitialAngle = ProjectX(BaseAngle)
+            InitialScale = ProjectY(BaseAngle)
+        Else
+            InitialAngle = ProjectY(BaseAngle)
+            InitialScale = ProjectX(BaseAngle)
+        End If
+
+        StepSimulation()
+        _labelSix.Text = Format(_intermediateX, "0.00") & " / " & Format(_gapDistance, "0.00")
+        AdvanceState()
+        _labelSeven.Text = Format(_intermediateX, "0.00") & " / " & Format(_gapDistance, "0.00")
+        UpdateResults()
+        UpdateCoefficients()
+        _labelEight.Text = Format(_intermediateX, "0.00") & " / " & Format(_gapDistance, "0.00")
+        CalculateResults()
+        ComputeCoefficients()
+        _labelNine.Text = Format(_intermediateX, "0.00") & " / " & Format(_gapDistance, "0.00")
+        ComputeCoefficients2()
+        _labelTen.Text = Format(_intermediateX, "0.00") & " / " & Format(_gapDistance, "0.00")
+    End Sub
+
 
     Private Sub OnTick(ByVal sender As Object, ByVal e As System.EventArgs) Handles _refreshTimer.Tick
         ' The overlays are repositioned on every tick, and Nothing is passed because the handler
