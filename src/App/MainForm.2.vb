@@ -225,7 +225,20 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Form4 stands, owned by this window, while NaviGAP or Ruler is on; Load and both toggles apply it.
+    ''' Stores what Load restores (the application saves the settings at shutdown) and releases F9.
+    ''' </summary>
+    Private Sub OnWindowClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        AppHost.Settings.Spin = _zoomComboBox.Text
+        AppHost.Settings.ruler = ParseNumberOrZero(_distanceTextBox.Text)
+        AppHost.Settings.c3 = CStr(_gapBoxMenuItem.Checked)
+        AppHost.Settings.c4 = CStr(_angle360MenuItem.Checked)
+        AppHost.Settings.c5 = CStr(_naviSpMenuItem.Checked)
+        UnregisterHotKey(Handle, _hotKeyId2)
+    End Sub
+
+    ''' <summary>
+    ''' Form4 stands, owned by this window, while NaviGAP or Ruler is on; Load and both toggles
+    ''' apply this rule.
     ''' </summary>
     Private Sub ShowOrCloseForm4()
         If CBool(AppHost.Settings.c1) OrElse CBool(AppHost.Settings.c2) Then
