@@ -230,6 +230,8 @@ Partial Public Class MainForm
     Private Sub OnWindowClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         AppHost.Settings.Spin = _zoomComboBox.Text
         AppHost.Settings.ruler = ParseNumberOrZero(_distanceTextBox.Text)
+        AppHost.Settings.c1 = CStr(_naviGapMenuItem.Checked)
+        AppHost.Settings.c2 = CStr(_rulerMenuItem.Checked)
         AppHost.Settings.c3 = CStr(_gapBoxMenuItem.Checked)
         AppHost.Settings.c4 = CStr(_angle360MenuItem.Checked)
         AppHost.Settings.c5 = CStr(_naviSpMenuItem.Checked)
