@@ -74,6 +74,11 @@ Public Class MainFormTests
         Press(Keys.End)
         Assert.Equal(0.98, overlay4.Opacity, 5)
         Assert.Equal(0.98, AppHost.Settings.f4op, 5)
+
+        ' With Form4 closed, End steps on from the saved opacity.
+        Form._naviGapMenuItem.PerformClick()
+        Press(Keys.End)
+        Assert.Equal(0.97, AppHost.Settings.f4op, 5)
     End Sub
 
     <Fact>

@@ -12,9 +12,7 @@ Public Class Form4
         TopMost = True
         StartPosition = FormStartPosition.Manual
         Size = New Size(120, 120)
-    End Sub
-
-    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Set here, not in Load, so Home/End step from the saved opacity while the form is hidden.
         Opacity = AppHost.Settings.f4op
     End Sub
 End Class
