@@ -1,4 +1,3 @@
-Imports AppCore
 
 Public Class CalculationTests
     Inherits FormTest
@@ -14,7 +13,7 @@ Public Class CalculationTests
     ''' <summary>A new form, not shown: the models run on the fields a test sets.</summary>
     Private Sub NewFormAt(ByVal power As String, ByVal level As Single)
         Form = New App.MainForm()
-        AppHost.Settings.Power = power
+        My.Settings.Power = power
         Form.FourthInput = 0
         SetField(Form, "_currentLevel", level)
     End Sub
@@ -35,7 +34,7 @@ Public Class CalculationTests
         Assert.True(rows.Distinct().Count() > 1)
 
         Form._modeComboBox.SelectedItem = "30"
-        Assert.Equal("30", AppHost.Settings.Power)
+        Assert.Equal("30", My.Settings.Power)
         Dim after As String() = ResultRows()
         For i As Integer = 0 To 3
             Assert.NotEqual(rows(i), after(i))
@@ -81,7 +80,7 @@ Public Class CalculationTests
         Dim angles As Single() = CType(Table("_angleBuffer").Clone(), Single())
         Dim rates As Single() = CType(Table("_rateTable").Clone(), Single())
 
-        AppHost.Settings.Power = "41"
+        My.Settings.Power = "41"
         Form.FourthInput = 5
         Invoke(Form, "StepSimulation")
         Assert.Equal(angles, Table("_angleBuffer"))

@@ -61,9 +61,9 @@ Public MustInherit Class FormTest
     Protected Form As App.MainForm
 
     Protected Sub New()
-        For Each setting As Configuration.SettingsProperty In AppCore.AppHost.Settings.Properties
+        For Each setting As Configuration.SettingsProperty In My.Settings.Properties
             Dim converter = ComponentModel.TypeDescriptor.GetConverter(setting.PropertyType)
-            AppCore.AppHost.Settings(setting.Name) = converter.ConvertFromInvariantString(CStr(setting.DefaultValue))
+            My.Settings(setting.Name) = converter.ConvertFromInvariantString(CStr(setting.DefaultValue))
         Next
     End Sub
 

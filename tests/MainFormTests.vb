@@ -1,5 +1,4 @@
 Imports System.Security.Cryptography
-Imports AppCore
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -23,11 +22,11 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub LoadRestoresTheSettings()
-        AppHost.Settings.Power = "30"
-        AppHost.Settings.Spin = "5"
-        AppHost.Settings.ruler = 3.5!
-        AppHost.Settings.c1 = "True"
-        AppHost.Settings.c5 = "True"
+        My.Settings.Power = "30"
+        My.Settings.Spin = "5"
+        My.Settings.ruler = 3.5!
+        My.Settings.c1 = "True"
+        My.Settings.c5 = "True"
         Form = ShowBehindCheck()
 
         Assert.Equal("30", Form._modeComboBox.SelectedItem)
@@ -43,9 +42,9 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub KeysMoveTheOverlaysAndSetTheirOpacity()
-        AppHost.Settings.c1 = "True"
-        AppHost.Settings.c5 = "True"
-        AppHost.Settings.f4op = 0.97!
+        My.Settings.c1 = "True"
+        My.Settings.c5 = "True"
+        My.Settings.f4op = 0.97!
         Form = ShowBehindCheck()
         Dim overlay2 As Form = My.MyProject.Forms.Form2
         Dim overlay4 As Form = My.MyProject.Forms.Form4
@@ -54,31 +53,31 @@ Public Class MainFormTests
 
         Press(Keys.Up Or Keys.Shift)
         Assert.Equal(New Point(start2.X, start2.Y - 1), overlay2.Location)
-        Assert.Equal(-1, AppHost.Settings.AdjustY2)
+        Assert.Equal(-1, My.Settings.AdjustY2)
 
         Press(Keys.Left Or Keys.Control)
         Assert.Equal(New Point(start4.X - 1, start4.Y), overlay4.Location)
-        Assert.Equal(-1, AppHost.Settings.AdjustX4)
+        Assert.Equal(-1, My.Settings.AdjustX4)
 
         Press(Keys.Right Or Keys.Alt)
-        Assert.Equal(1, AppHost.Settings.AdjustX1)
+        Assert.Equal(1, My.Settings.AdjustX1)
         Assert.Equal(New Point(start2.X, start2.Y - 1), overlay2.Location)
         Assert.Equal(New Point(start4.X - 1, start4.Y), overlay4.Location)
 
         Press(Keys.Home)
         Assert.Equal(0.98, overlay4.Opacity, 5)
-        Assert.Equal(0.98, AppHost.Settings.f4op, 5)
+        Assert.Equal(0.98, My.Settings.f4op, 5)
         Press(Keys.Home)
         Press(Keys.Home)
         Assert.Equal(0.99, overlay4.Opacity, 5)
         Press(Keys.End)
         Assert.Equal(0.98, overlay4.Opacity, 5)
-        Assert.Equal(0.98, AppHost.Settings.f4op, 5)
+        Assert.Equal(0.98, My.Settings.f4op, 5)
 
         ' With Form4 closed, End steps on from the saved opacity.
         Form._naviGapMenuItem.PerformClick()
         Press(Keys.End)
-        Assert.Equal(0.97, AppHost.Settings.f4op, 5)
+        Assert.Equal(0.97, My.Settings.f4op, 5)
     End Sub
 
     <Fact>
@@ -113,12 +112,12 @@ Public Class MainFormTests
     Public Sub TimerPlacesTheOverlaysAndRestoresTheCaption()
         Form = ShowBehindCheck()
         Form._refreshTimer.Stop()
-        AppHost.Settings.AdjustX1 = 3
-        AppHost.Settings.AdjustY1 = 4
-        AppHost.Settings.AdjustX2 = 10
-        AppHost.Settings.AdjustY2 = 20
-        AppHost.Settings.AdjustX4 = 30
-        AppHost.Settings.AdjustY4 = 40
+        My.Settings.AdjustX1 = 3
+        My.Settings.AdjustY1 = 4
+        My.Settings.AdjustX2 = 10
+        My.Settings.AdjustY2 = 20
+        My.Settings.AdjustX4 = 30
+        My.Settings.AdjustY4 = 40
 
         Tick()
         Assert.Equal(New Point(13, 24), My.MyProject.Forms.Form2.Location)
@@ -135,20 +134,20 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub NaviGapAndRulerShowOrCloseForm4()
-        AppHost.Settings.c1 = "True"
-        AppHost.Settings.c2 = "False"
+        My.Settings.c1 = "True"
+        My.Settings.c2 = "False"
         Form = ShowBehindCheck()
         Dim overlay As Form = My.MyProject.Forms.Form4
         Assert.True(overlay.Visible)
 
         Form._naviGapMenuItem.PerformClick()
         Assert.False(overlay.Visible)
-        Assert.Equal("False", AppHost.Settings.c1)
+        Assert.Equal("False", My.Settings.c1)
 
         Form._rulerMenuItem.PerformClick()
         Assert.True(My.MyProject.Forms.Form4.Visible)
         Assert.Same(Form, My.MyProject.Forms.Form4.Owner)
-        Assert.Equal("True", AppHost.Settings.c2)
+        Assert.Equal("True", My.Settings.c2)
     End Sub
 
     <Fact>

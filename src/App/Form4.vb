@@ -13,7 +13,7 @@ Public Class Form4
         StartPosition = FormStartPosition.Manual
         Size = New Size(120, 120)
         ' Set here, not in Load, so Home/End step from the saved opacity while the form is hidden.
-        Opacity = AppHost.Settings.f4op
+        Opacity = My.Settings.f4op
     End Sub
 End Class
 End Namespace

@@ -574,7 +574,7 @@ Partial Public Class MainForm
     ''' one's result into its own Results label.
     ''' </summary>
     Private Sub OnInputChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _textBoxOne.TextChanged, _textBoxTwo.TextChanged, _textBoxThree.TextChanged, _textBoxFour.TextChanged, _textBoxFive.TextChanged, _modeComboBox.SelectedIndexChanged
-        AppHost.Settings.Power = _modeComboBox.Text
+        My.Settings.Power = _modeComboBox.Text
         FirstInput = ParseNumberOrZero(_textBoxOne.Text)
         BaseAngle = ParseNumberOrZero(_textBoxTwo.Text)
         StartValue = ParseNumberOrZero(_textBoxThree.Text)
@@ -622,8 +622,8 @@ Partial Public Class MainForm
     ''' X4/Y4 pairs move Form2 and Form4 alone.
     ''' </summary>
     Private Sub PositionOverlays(ByVal sender As Object, ByVal e As System.EventArgs)
-        FormRegistry.Forms.Form2.Location = New Point(AppHost.Settings.AdjustX1 + AppHost.Settings.AdjustX2, AppHost.Settings.AdjustY1 + AppHost.Settings.AdjustY2)
-        FormRegistry.Forms.Form4.Location = New Point(AppHost.Settings.AdjustX1 + AppHost.Settings.AdjustX4, AppHost.Settings.AdjustY1 + AppHost.Settings.AdjustY4)
+        My.Forms.Form2.Location = New Point(My.Settings.AdjustX1 + My.Settings.AdjustX2, My.Settings.AdjustY1 + My.Settings.AdjustY2)
+        My.Forms.Form4.Location = New Point(My.Settings.AdjustX1 + My.Settings.AdjustX4, My.Settings.AdjustY1 + My.Settings.AdjustY4)
     End Sub
 
 End Class

@@ -172,7 +172,7 @@ Partial Public Class MainForm
         Call PositionOverlays(Nothing, Nothing)
         LoadSavedSettings()
 
-        _modeComboBox.SelectedItem = AppHost.Settings.Power
+        _modeComboBox.SelectedItem = My.Settings.Power
         _zoomComboBox.SelectedItem = "7"
 
         ' The form sees key presses before the focused control does.
@@ -186,24 +186,24 @@ Partial Public Class MainForm
         _textBoxFive.Text = CStr(100)
 
 
-        _distanceTextBox.Text = CStr(AppHost.Settings.ruler)
+        _distanceTextBox.Text = CStr(My.Settings.ruler)
         _zoomFactor = 0.2777778F
 
 
         ' These saved values replace the selections made above.
-        _modeComboBox.SelectedItem = AppHost.Settings.Power
-        _zoomComboBox.SelectedItem = AppHost.Settings.Spin
-        _naviGapMenuItem.Checked = CBool(AppHost.Settings.c1)
-        _rulerMenuItem.Checked = CBool(AppHost.Settings.c2)
-        _gapBoxMenuItem.Checked = CBool(AppHost.Settings.c3)
-        _angle360MenuItem.Checked = CBool(AppHost.Settings.c4)
-        _naviSpMenuItem.Checked = CBool(AppHost.Settings.c5)
+        _modeComboBox.SelectedItem = My.Settings.Power
+        _zoomComboBox.SelectedItem = My.Settings.Spin
+        _naviGapMenuItem.Checked = CBool(My.Settings.c1)
+        _rulerMenuItem.Checked = CBool(My.Settings.c2)
+        _gapBoxMenuItem.Checked = CBool(My.Settings.c3)
+        _angle360MenuItem.Checked = CBool(My.Settings.c4)
+        _naviSpMenuItem.Checked = CBool(My.Settings.c5)
         _rotationRadioOne.Checked = True
         _rotationRadioTwo.Checked = False
         _radioButton3.Checked = False
 
 
-        If CBool(AppHost.Settings.c5) Then
+        If CBool(My.Settings.c5) Then
             Form2.Owner = Me
             Form2.Show()
             ' Showing an owned form moves focus to it; this returns focus to the main window.
@@ -228,13 +228,13 @@ Partial Public Class MainForm
     ''' Stores what Load restores (the application saves the settings at shutdown) and releases F9.
     ''' </summary>
     Private Sub OnWindowClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        AppHost.Settings.Spin = _zoomComboBox.Text
-        AppHost.Settings.ruler = ParseNumberOrZero(_distanceTextBox.Text)
-        AppHost.Settings.c1 = CStr(_naviGapMenuItem.Checked)
-        AppHost.Settings.c2 = CStr(_rulerMenuItem.Checked)
-        AppHost.Settings.c3 = CStr(_gapBoxMenuItem.Checked)
-        AppHost.Settings.c4 = CStr(_angle360MenuItem.Checked)
-        AppHost.Settings.c5 = CStr(_naviSpMenuItem.Checked)
+        My.Settings.Spin = _zoomComboBox.Text
+        My.Settings.ruler = ParseNumberOrZero(_distanceTextBox.Text)
+        My.Settings.c1 = CStr(_naviGapMenuItem.Checked)
+        My.Settings.c2 = CStr(_rulerMenuItem.Checked)
+        My.Settings.c3 = CStr(_gapBoxMenuItem.Checked)
+        My.Settings.c4 = CStr(_angle360MenuItem.Checked)
+        My.Settings.c5 = CStr(_naviSpMenuItem.Checked)
         UnregisterHotKey(Handle, _hotKeyId2)
     End Sub
 
@@ -243,7 +243,7 @@ Partial Public Class MainForm
     ''' apply this rule.
     ''' </summary>
     Private Sub ShowOrCloseForm4()
-        If CBool(AppHost.Settings.c1) OrElse CBool(AppHost.Settings.c2) Then
+        If CBool(My.Settings.c1) OrElse CBool(My.Settings.c2) Then
             Form4.Owner = Me
             Form4.Show()
             Me.Activate()
@@ -253,12 +253,12 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub OnNaviGapToggled(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        AppHost.Settings.c1 = CStr(_naviGapMenuItem.Checked)
+        My.Settings.c1 = CStr(_naviGapMenuItem.Checked)
         ShowOrCloseForm4()
     End Sub
 
     Private Sub OnRulerToggled(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        AppHost.Settings.c2 = CStr(_rulerMenuItem.Checked)
+        My.Settings.c2 = CStr(_rulerMenuItem.Checked)
         ShowOrCloseForm4()
     End Sub
 End Class

@@ -1,5 +1,3 @@
-Imports AppCore
-
 Namespace App
 Partial Public Class MainForm
     Inherits Form
@@ -9,68 +7,68 @@ Partial Public Class MainForm
             ' Shift is tested before Control, so Shift+Ctrl moves only Form2. Each press moves one
             ' pixel and changes the stored offset by the same amount.
             If e.Shift Then
-                AppHost.Settings.AdjustY2 -= 1
-                FormRegistry.Forms.Form2.Location = New Point(FormRegistry.Forms.Form2.Location.X, FormRegistry.Forms.Form2.Location.Y - 1)
+                My.Settings.AdjustY2 -= 1
+                My.Forms.Form2.Location = New Point(My.Forms.Form2.Location.X, My.Forms.Form2.Location.Y - 1)
             ElseIf e.Control Then
-                AppHost.Settings.AdjustY4 -= 1
-                FormRegistry.Forms.Form4.Location = New Point(FormRegistry.Forms.Form4.Location.X, FormRegistry.Forms.Form4.Location.Y - 1)
+                My.Settings.AdjustY4 -= 1
+                My.Forms.Form4.Location = New Point(My.Forms.Form4.Location.X, My.Forms.Form4.Location.Y - 1)
             ElseIf e.Alt Then
-                AppHost.Settings.AdjustY1 -= 1
+                My.Settings.AdjustY1 -= 1
             End If
         End If
 
         If e.KeyCode = Keys.Down Then 'adjust render windows 
             If e.Shift Then
-                AppHost.Settings.AdjustY2 += 1
-                FormRegistry.Forms.Form2.Location = New Point(FormRegistry.Forms.Form2.Location.X, FormRegistry.Forms.Form2.Location.Y + 1)
+                My.Settings.AdjustY2 += 1
+                My.Forms.Form2.Location = New Point(My.Forms.Form2.Location.X, My.Forms.Form2.Location.Y + 1)
             ElseIf e.Control Then
-                AppHost.Settings.AdjustY4 += 1
-                FormRegistry.Forms.Form4.Location = New Point(FormRegistry.Forms.Form4.Location.X, FormRegistry.Forms.Form4.Location.Y + 1)
+                My.Settings.AdjustY4 += 1
+                My.Forms.Form4.Location = New Point(My.Forms.Form4.Location.X, My.Forms.Form4.Location.Y + 1)
             ElseIf e.Alt Then
-                AppHost.Settings.AdjustY1 += 1
+                My.Settings.AdjustY1 += 1
             End If
         End If
         If e.KeyCode = Keys.Left Then 'adjust render windows 
             If e.Shift Then
-                AppHost.Settings.AdjustX2 -= 1
-                FormRegistry.Forms.Form2.Location = New Point(FormRegistry.Forms.Form2.Location.X - 1, FormRegistry.Forms.Form2.Location.Y)
+                My.Settings.AdjustX2 -= 1
+                My.Forms.Form2.Location = New Point(My.Forms.Form2.Location.X - 1, My.Forms.Form2.Location.Y)
             ElseIf e.Control Then
-                AppHost.Settings.AdjustX4 -= 1
-                FormRegistry.Forms.Form4.Location = New Point(FormRegistry.Forms.Form4.Location.X - 1, FormRegistry.Forms.Form4.Location.Y)
+                My.Settings.AdjustX4 -= 1
+                My.Forms.Form4.Location = New Point(My.Forms.Form4.Location.X - 1, My.Forms.Form4.Location.Y)
             ElseIf e.Alt Then
-                AppHost.Settings.AdjustX1 -= 1
+                My.Settings.AdjustX1 -= 1
             End If
         End If
 
         If e.KeyCode = Keys.Right Then 'adjust render windows 
             If e.Shift Then
-                AppHost.Settings.AdjustX2 += 1
-                FormRegistry.Forms.Form2.Location = New Point(FormRegistry.Forms.Form2.Location.X + 1, FormRegistry.Forms.Form2.Location.Y)
+                My.Settings.AdjustX2 += 1
+                My.Forms.Form2.Location = New Point(My.Forms.Form2.Location.X + 1, My.Forms.Form2.Location.Y)
             ElseIf e.Control Then
-                AppHost.Settings.AdjustX4 += 1
-                FormRegistry.Forms.Form4.Location = New Point(FormRegistry.Forms.Form4.Location.X + 1, FormRegistry.Forms.Form4.Location.Y)
+                My.Settings.AdjustX4 += 1
+                My.Forms.Form4.Location = New Point(My.Forms.Form4.Location.X + 1, My.Forms.Form4.Location.Y)
             ElseIf e.Alt Then
-                AppHost.Settings.AdjustX1 += 1
+                My.Settings.AdjustX1 += 1
             End If
         End If
 
         If e.KeyCode = Keys.Home Then 'opacity for Form4
-            If FormRegistry.Forms.Form4.Opacity >= 0.99 Then
+            If My.Forms.Form4.Opacity >= 0.99 Then
                 'nothing
             Else
-                FormRegistry.Forms.Form4.Opacity += 0.01
+                My.Forms.Form4.Opacity += 0.01
                 ' Opacity is a Double; CSng narrows it to fit the Single setting, so the saved
                 ' value is what the form reports after the step.
-                AppHost.Settings.f4op = CSng(FormRegistry.Forms.Form4.Opacity)
+                My.Settings.f4op = CSng(My.Forms.Form4.Opacity)
             End If
         End If
 
         If e.KeyCode = Keys.End Then 'opacity for Form4
-            If FormRegistry.Forms.Form4.Opacity <= 0.0 Then
+            If My.Forms.Form4.Opacity <= 0.0 Then
                 'nothing
             Else
-                FormRegistry.Forms.Form4.Opacity -= 0.01
-                AppHost.Settings.f4op = CSng(FormRegistry.Forms.Form4.Opacity)
+                My.Forms.Form4.Opacity -= 0.01
+                My.Settings.f4op = CSng(My.Forms.Form4.Opacity)
             End If
         End If
 

@@ -13,7 +13,7 @@ Partial Public Class MainForm
         ' There is no Case Else, so any other value fills nothing. The tables then keep whatever
         ' they held before this call, and the averaging and level shift below still run on those
         ' old values.
-        Select Case AppCore.AppHost.Settings.Power
+        Select Case My.Settings.Power
             ' Every Case has the same layout: five angle fits, five slope fits, five rate fits,
             ' and three fits each for _curveA and _curveB at FirstIndex, ThirdIndex and
             ' FifthIndex. Each Case holds its own coefficients, and nothing is shared or blended

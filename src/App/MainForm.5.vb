@@ -14,7 +14,7 @@ Partial Public Class MainForm
         ' Only Power values 25 through 40 have a case. Any other value matches nothing, so no
         ' array is rewritten and the level shift below is applied again on top of whatever the
         ' arrays held before.
-        Select Case AppCore.AppHost.Settings.Power
+        Select Case My.Settings.Power
             ' Every case block has the same layout: five _angleBuffer entries, five _slopeTable
             ' entries, five _rateTable entries, then _curveA and _curveB at FirstIndex, ThirdIndex
             ' and FifthIndex only. The exponents in each polynomial are the index names

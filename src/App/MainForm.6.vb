@@ -14,7 +14,7 @@ Partial Public Class MainForm
         ' The level must match one of the sixteen labels "25" to "40" exactly. Any other value
         ' matches no case, so nothing is assigned and _levelsA keeps whatever the previous call or
         ' initializer left in it. There is no Case Else and no interpolation between levels.
-        Select Case AppCore.AppHost.Settings.Power
+        Select Case My.Settings.Power
             ' Within one case the constant terms fall from slot to slot, about 16 to 17 apart at
             ' this level. From one level to the next the constants change by about 2. For example,
             ' the first slot goes 248.08 at 40, then 246.18 at 39, then 244.26 at 38. A

@@ -10,7 +10,7 @@ Partial Public Class MainForm
     Private Sub CalculateResults()
         ' Only the sixteen whole values 25 through 40 match a Case. Any other setting assigns
         ' nothing, so Results keeps what it held after the previous call.
-        Select Case AppCore.AppHost.Settings.Power
+        Select Case My.Settings.Power
             ' Every case has the same five target slots, so adding a level means supplying all
             ' five curves. Otherwise some slots would carry values from an earlier level.
             Case 40

@@ -16,7 +16,7 @@ Partial Public Class MainForm
         ' this call, and the steps after the Select still run on them. Each matching case writes
         ' every _slopeTable and _rateTable entry, and the First, Third and Fifth entries of
         ' _curveA and _curveB.
-        Select Case AppCore.AppHost.Settings.Power
+        Select Case My.Settings.Power
             ' Each case evaluates fitted polynomials in FourthInput. Each has a constant and a
             ' linear term, then terms raised to ThirdIndex, FourthIndex, FifthIndex and, in a few
             ' rows, SixthIndex and SeventhIndex. Signs differ between rows and between cases, so

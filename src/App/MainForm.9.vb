@@ -19,7 +19,7 @@ Partial Public Class MainForm
         ' the value from whichever Power was used on an earlier call. The index constants also
         ' serve as the powers of FourthInput in every row. Changing one of them therefore changes
         ' the terms of every curve as well as which entry is written.
-        If AppCore.AppHost.Settings.Power = "40" Then
+        If My.Settings.Power = "40" Then
             ' Each row is a leading constant plus coefficients times powers of FourthInput. The
             ' sign of each term sits in the operator, so a coefficient copied without its sign
             ' flips that term. Taking only the leading constants, this set starts the slope
@@ -51,7 +51,7 @@ Partial Public Class MainForm
             _curveB(ThirdIndex) = 0.78098 + 0.0015294 * FourthInput + 0.00010177 * FourthInput ^ ThirdIndex + 0.0000056559 * FourthInput ^ FourthIndex + 0.00000013539 * FourthInput ^ FifthIndex
             _curveB(FifthIndex) = 0.77352 + 0.0035113 * FourthInput + 0.00026151 * FourthInput ^ ThirdIndex + 0.000012476 * FourthInput ^ FourthIndex + 0.0000002545 * FourthInput ^ FifthIndex
 
-        ElseIf AppCore.AppHost.Settings.Power = "39" Then
+        ElseIf My.Settings.Power = "39" Then
             ' Neighbouring Power sets differ by small steps, which helps spot a mistyped
             ' coefficient. The first slope constant is 1.5409 at "40" and 1.5298 here, a step of
             ' 0.0111. It keeps stepping by about 0.011 down to 1.3746 at "25".
@@ -78,7 +78,7 @@ Partial Public Class MainForm
             _curveB(FifthIndex) = 0.77078 + 0.0035666 * FourthInput + 0.00026361 * FourthInput ^ ThirdIndex + 0.000012044 * FourthInput ^ FourthIndex + 0.0000002345 * FourthInput ^ FifthIndex
 
 
-        ElseIf AppCore.AppHost.Settings.Power = "38" Then
+        ElseIf My.Settings.Power = "38" Then
             _slopeTable(FirstIndex) = 1.5187 - 0.01532 * FourthInput - 0.000099474 * FourthInput ^ ThirdIndex - 0.0000022175 * FourthInput ^ FourthIndex - 0.00000004425 * FourthInput ^ FifthIndex
             _slopeTable(SecondIndex) = 1.2534 - 0.016218 * FourthInput - 0.00017071 * FourthInput ^ ThirdIndex - 0.0000033361 * FourthInput ^ FourthIndex + 0.000000033258 * FourthInput ^ FifthIndex
             _slopeTable(ThirdIndex) = 1.0304 - 0.016801 * FourthInput - 0.0001489 * FourthInput ^ ThirdIndex - 0.0000058609 * FourthInput ^ FourthIndex - 0.00000018901 * FourthInput ^ FifthIndex
@@ -100,7 +100,7 @@ Partial Public Class MainForm
             _curveB(FifthIndex) = 0.76795 + 0.0036204 * FourthInput + 0.00026672 * FourthInput ^ ThirdIndex + 0.000011751 * FourthInput ^ FourthIndex + 0.00000021896 * FourthInput ^ FifthIndex
 
 
-        ElseIf AppCore.AppHost.Settings.Power = "37" Then
+        ElseIf My.Settings.Power = "37" Then
             _slopeTable(FirstIndex) = 1.5076 - 0.015336 * FourthInput - 0.000097316 * FourthInput ^ ThirdIndex - 0.0000025605 * FourthInput ^ FourthIndex - 0.000000063599 * FourthInput ^ FifthIndex
             _slopeTable(SecondIndex) = 1.2433 - 0.016272 * FourthInput - 0.00016687 * FourthInput ^ ThirdIndex - 0.0000035296 * FourthInput ^ FourthIndex + 0.000000016049 * FourthInput ^ FifthIndex
             _slopeTable(ThirdIndex) = 1.0226 - 0.016921 * FourthInput - 0.00015243 * FourthInput ^ ThirdIndex - 0.0000060068 * FourthInput ^ FourthIndex - 0.00000019912 * FourthInput ^ FifthIndex
@@ -121,7 +121,7 @@ Partial Public Class MainForm
             _curveB(ThirdIndex) = 0.77414 + 0.0016125 * FourthInput + 0.00011421 * FourthInput ^ ThirdIndex + 0.0000061261 * FourthInput ^ FourthIndex + 0.0000001388 * FourthInput ^ FifthIndex
             _curveB(FifthIndex) = 0.76505 + 0.0036727 * FourthInput + 0.00027081 * FourthInput ^ ThirdIndex + 0.000011596 * FourthInput ^ FourthIndex + 0.00000020789 * FourthInput ^ FifthIndex
 
-        ElseIf AppCore.AppHost.Settings.Power = "36" Then
+        ElseIf My.Settings.Power = "36" Then
             _slopeTable(FirstIndex) = 1.4965 - 0.015368 * FourthInput - 0.000096058 * FourthInput ^ ThirdIndex - 0.0000028432 * FourthInput ^ FourthIndex - 0.000000079578 * FourthInput ^ FifthIndex
             _slopeTable(SecondIndex) = 1.2332 - 0.016339 * FourthInput - 0.00016344 * FourthInput ^ ThirdIndex - 0.0000036884 * FourthInput ^ FourthIndex - 0.00000000061396 * FourthInput ^ FifthIndex
             _slopeTable(ThirdIndex) = 1.0146 - 0.017036 * FourthInput - 0.00015616 * FourthInput ^ ThirdIndex - 0.0000061856 * FourthInput ^ FourthIndex - 0.00000020927 * FourthInput ^ FifthIndex
@@ -142,7 +142,7 @@ Partial Public Class MainForm
             _curveB(ThirdIndex) = 0.77171 + 0.0016315 * FourthInput + 0.00011862 * FourthInput ^ ThirdIndex + 0.0000064325 * FourthInput ^ FourthIndex + 0.0000001459 * FourthInput ^ FifthIndex
             _curveB(FifthIndex) = 0.76205 + 0.0037236 * FourthInput + 0.00027589 * FourthInput ^ ThirdIndex + 0.00001158 * FourthInput ^ FourthIndex + 0.00000020129 * FourthInput ^ FifthIndex
 
-        ElseIf AppCore.AppHost.Settings.Power = "35" Then
+        ElseIf My.Settings.Power = "35" Then
             _slopeTable(FirstIndex) = 1.4854 - 0.015417 * FourthInput - 0.0000957 * FourthInput ^ ThirdIndex - 0.0000030657 * FourthInput ^ FourthIndex - 0.000000092189 * FourthInput ^ FifthIndex
             _slopeTable(SecondIndex) = 1.2232 - 0.01642 * FourthInput - 0.0001604 * FourthInput ^ ThirdIndex - 0.0000038124 * FourthInput ^ FourthIndex - 0.000000016729 * FourthInput ^ FifthIndex
             _slopeTable(ThirdIndex) = 1.0066 - 0.017147 * FourthInput - 0.00016009 * FourthInput ^ ThirdIndex - 0.0000063974 * FourthInput ^ FourthIndex - 0.00000021947 * FourthInput ^ FifthIndex
@@ -163,7 +163,7 @@ Partial Public Class MainForm
             _curveB(ThirdIndex) = 0.76922 + 0.0016461 * FourthInput + 0.00012316 * FourthInput ^ ThirdIndex + 0.0000068139 * FourthInput ^ FourthIndex + 0.00000015599 * FourthInput ^ FifthIndex
             _curveB(FifthIndex) = 0.75897 + 0.0037731 * FourthInput + 0.00028198 * FourthInput ^ ThirdIndex + 0.000011703 * FourthInput ^ FourthIndex + 0.00000019916 * FourthInput ^ FifthIndex
 
-        ElseIf AppCore.AppHost.Settings.Power = "34" Then
+        ElseIf My.Settings.Power = "34" Then
             _slopeTable(FirstIndex) = 1.4743 - 0.015482 * FourthInput - 0.000096243 * FourthInput ^ ThirdIndex - 0.0000032281 * FourthInput ^ FourthIndex - 0.00000010143 * FourthInput ^ FifthIndex
             _slopeTable(SecondIndex) = 1.2132 - 0.016516 * FourthInput - 0.00015777 * FourthInput ^ ThirdIndex - 0.0000039018 * FourthInput ^ FourthIndex - 0.000000032298 * FourthInput ^ FifthIndex
             _slopeTable(ThirdIndex) = 0.99853 - 0.017254 * FourthInput - 0.00016422 * FourthInput ^ ThirdIndex - 0.000006642 * FourthInput ^ FourthIndex - 0.00000022971 * FourthInput ^ FifthIndex
@@ -184,7 +184,7 @@ Partial Public Class MainForm
             _curveB(ThirdIndex) = 0.76665 + 0.0016564 * FourthInput + 0.00012783 * FourthInput ^ ThirdIndex + 0.0000072701 * FourthInput ^ FourthIndex + 0.00000016906 * FourthInput ^ FifthIndex
             _curveB(FifthIndex) = 0.75581 + 0.003821 * FourthInput + 0.00028905 * FourthInput ^ ThirdIndex + 0.000011965 * FourthInput ^ FourthIndex + 0.0000002015 * FourthInput ^ FifthIndex
 
-        ElseIf AppCore.AppHost.Settings.Power = "33" Then
+        ElseIf My.Settings.Power = "33" Then
             _slopeTable(FirstIndex) = 1.4632 - 0.015563 * FourthInput - 0.000097686 * FourthInput ^ ThirdIndex - 0.0000033302 * FourthInput ^ FourthIndex - 0.0000001073 * FourthInput ^ FifthIndex
             _slopeTable(SecondIndex) = 1.2032 - 0.016625 * FourthInput - 0.00015554 * FourthInput ^ ThirdIndex - 0.0000039564 * FourthInput ^ FourthIndex - 0.000000047324 * FourthInput ^ FifthIndex
             _slopeTable(ThirdIndex) = 0.99035 - 0.017356 * FourthInput - 0.00016855 * FourthInput ^ ThirdIndex - 0.0000069195 * FourthInput ^ FourthIndex - 0.00000024 * FourthInput ^ FifthIndex
@@ -205,7 +205,7 @@ Partial Public Class MainForm
             _curveB(ThirdIndex) = 0.76402 + 0.0016624 * FourthInput + 0.00013263 * FourthInput ^ ThirdIndex + 0.0000078012 * FourthInput ^ FourthIndex + 0.00000018512 * FourthInput ^ FifthIndex
             _curveB(FifthIndex) = 0.75256 + 0.0038676 * FourthInput + 0.00029711 * FourthInput ^ ThirdIndex + 0.000012364 * FourthInput ^ FourthIndex + 0.0000002083 * FourthInput ^ FifthIndex
 
-        ElseIf AppCore.AppHost.Settings.Power = "32" Then
+        ElseIf My.Settings.Power = "32" Then
             _slopeTable(FirstIndex) = 1.4522 - 0.015661 * FourthInput - 0.00010003 * FourthInput ^ ThirdIndex - 0.0000033721 * FourthInput ^ FourthIndex - 0.00000010981 * FourthInput ^ FifthIndex
             _slopeTable(SecondIndex) = 1.1933 - 0.016748 * FourthInput - 0.0001537 * FourthInput ^ ThirdIndex - 0.0000039763 * FourthInput ^ FourthIndex - 0.000000061801 * FourthInput ^ FifthIndex
             _slopeTable(ThirdIndex) = 0.98208 - 0.017454 * FourthInput - 0.00017308 * FourthInput ^ ThirdIndex - 0.00000723 * FourthInput ^ FourthIndex - 0.00000025034 * FourthInput ^ FifthIndex
@@ -226,7 +226,7 @@ Partial Public Class MainForm
             _curveB(ThirdIndex) = 0.76132 + 0.001664 * FourthInput + 0.00013756 * FourthInput ^ ThirdIndex + 0.0000084071 * FourthInput ^ FourthIndex + 0.00000020416 * FourthInput ^ FifthIndex
             _curveB(FifthIndex) = 0.74922 + 0.0039127 * FourthInput + 0.00030617 * FourthInput ^ ThirdIndex + 0.000012903 * FourthInput ^ FourthIndex + 0.00000021958 * FourthInput ^ FifthIndex
 
-        ElseIf AppCore.AppHost.Settings.Power = "31" Then
+        ElseIf My.Settings.Power = "31" Then
             _slopeTable(FirstIndex) = 1.4411 - 0.015775 * FourthInput - 0.00010327 * FourthInput ^ ThirdIndex - 0.0000033537 * FourthInput ^ FourthIndex - 0.00000010894 * FourthInput ^ FifthIndex
             _slopeTable(SecondIndex) = 1.1834 - 0.016886 * FourthInput - 0.00015227 * FourthInput ^ ThirdIndex - 0.0000039615 * FourthInput ^ FourthIndex - 0.000000075734 * FourthInput ^ FifthIndex
             _slopeTable(ThirdIndex) = 0.97373 - 0.017548 * FourthInput - 0.00017782 * FourthInput ^ ThirdIndex - 0.0000075733 * FourthInput ^ FourthIndex - 0.00000026072 * FourthInput ^ FifthIndex
@@ -247,7 +247,7 @@ Partial Public Class MainForm
             _curveB(ThirdIndex) = 0.75854 + 0.0016613 * FourthInput + 0.00014263 * FourthInput ^ ThirdIndex + 0.000009088 * FourthInput ^ FourthIndex + 0.00000022619 * FourthInput ^ FifthIndex
             _curveB(FifthIndex) = 0.7458 + 0.0039563 * FourthInput + 0.00031622 * FourthInput ^ ThirdIndex + 0.000013581 * FourthInput ^ FourthIndex + 0.00000023532 * FourthInput ^ FifthIndex
 
-        ElseIf AppCore.AppHost.Settings.Power = "30" Then
+        ElseIf My.Settings.Power = "30" Then
             _slopeTable(FirstIndex) = 1.4301 - 0.015906 * FourthInput - 0.00010742 * FourthInput ^ ThirdIndex - 0.0000032752 * FourthInput ^ FourthIndex - 0.00000010471 * FourthInput ^ FifthIndex
             _slopeTable(SecondIndex) = 1.1735 - 0.017037 * FourthInput - 0.00015124 * FourthInput ^ ThirdIndex - 0.000003912 * FourthInput ^ FourthIndex - 0.000000089121 * FourthInput ^ FifthIndex
             _slopeTable(ThirdIndex) = 0.96529 - 0.017637 * FourthInput - 0.00018275 * FourthInput ^ ThirdIndex - 0.0000079495 * FourthInput ^ FourthIndex - 0.00000027114 * FourthInput ^ FifthIndex
@@ -268,7 +268,7 @@ Partial Public Class MainForm
             _curveB(ThirdIndex) = 0.7557 + 0.0016542 * FourthInput + 0.00014782 * FourthInput ^ ThirdIndex + 0.0000098436 * FourthInput ^ FourthIndex + 0.00000025119 * FourthInput ^ FifthIndex
             _curveB(FifthIndex) = 0.74229 + 0.0039985 * FourthInput + 0.00032727 * FourthInput ^ ThirdIndex + 0.000014397 * FourthInput ^ FourthIndex + 0.00000025553 * FourthInput ^ FifthIndex
 
-        ElseIf AppCore.AppHost.Settings.Power = "29" Then
+        ElseIf My.Settings.Power = "29" Then
             _slopeTable(FirstIndex) = 1.419 - 0.016053 * FourthInput - 0.00011246 * FourthInput ^ ThirdIndex - 0.0000031364 * FourthInput ^ FourthIndex - 0.000000097107 * FourthInput ^ FifthIndex
             _slopeTable(SecondIndex) = 1.1636 - 0.017202 * FourthInput - 0.00015061 * FourthInput ^ ThirdIndex - 0.0000038278 * FourthInput ^ FourthIndex - 0.00000010196 * FourthInput ^ FifthIndex
             _slopeTable(ThirdIndex) = 0.95677 - 0.017721 * FourthInput - 0.00018788 * FourthInput ^ ThirdIndex - 0.0000083587 * FourthInput ^ FourthIndex - 0.00000028161 * FourthInput ^ FifthIndex
@@ -290,7 +290,7 @@ Partial Public Class MainForm
             _curveB(FifthIndex) = 0.7387 + 0.0040392 * FourthInput + 0.0003393 * FourthInput ^ ThirdIndex + 0.000015351 * FourthInput ^ FourthIndex + 0.00000028021 * FourthInput ^ FifthIndex
 
 
-        ElseIf AppCore.AppHost.Settings.Power = "28" Then
+        ElseIf My.Settings.Power = "28" Then
             _slopeTable(FirstIndex) = 1.408 - 0.016216 * FourthInput - 0.00011841 * FourthInput ^ ThirdIndex - 0.0000029374 * FourthInput ^ FourthIndex - 0.000000086133 * FourthInput ^ FifthIndex
             _slopeTable(SecondIndex) = 1.1538 - 0.017381 * FourthInput - 0.00015038 * FourthInput ^ ThirdIndex - 0.0000037088 * FourthInput ^ FourthIndex - 0.00000011425 * FourthInput ^ FifthIndex
             _slopeTable(ThirdIndex) = 0.94817 - 0.017801 * FourthInput - 0.00019321 * FourthInput ^ ThirdIndex - 0.0000088007 * FourthInput ^ FourthIndex - 0.00000029213 * FourthInput ^ FifthIndex
@@ -311,7 +311,7 @@ Partial Public Class MainForm
             _curveB(ThirdIndex) = 0.7498 + 0.0016269 * FourthInput + 0.0001586 * FourthInput ^ ThirdIndex + 0.00001158 * FourthInput ^ FourthIndex + 0.00000031017 * FourthInput ^ FifthIndex
             _curveB(FifthIndex) = 0.73502 + 0.0040784 * FourthInput + 0.00035233 * FourthInput ^ ThirdIndex + 0.000016445 * FourthInput ^ FourthIndex + 0.00000030937 * FourthInput ^ FifthIndex
 
-        ElseIf AppCore.AppHost.Settings.Power = "27" Then
+        ElseIf My.Settings.Power = "27" Then
             _slopeTable(FirstIndex) = 1.3969 - 0.016396 * FourthInput - 0.00012525 * FourthInput ^ ThirdIndex - 0.0000026782 * FourthInput ^ FourthIndex - 0.000000071793 * FourthInput ^ FifthIndex
             _slopeTable(SecondIndex) = 1.144 - 0.017574 * FourthInput - 0.00015055 * FourthInput ^ ThirdIndex - 0.0000035551 * FourthInput ^ FourthIndex - 0.000000126 * FourthInput ^ FifthIndex
             _slopeTable(ThirdIndex) = 0.93948 - 0.017877 * FourthInput - 0.00019875 * FourthInput ^ ThirdIndex - 0.0000092756 * FourthInput ^ FourthIndex - 0.00000030269 * FourthInput ^ FifthIndex
@@ -332,7 +332,7 @@ Partial Public Class MainForm
             _curveB(ThirdIndex) = 0.74674 + 0.0016067 * FourthInput + 0.00016419 * FourthInput ^ ThirdIndex + 0.00001256 * FourthInput ^ FourthIndex + 0.00000034413 * FourthInput ^ FifthIndex
             _curveB(FifthIndex) = 0.73125 + 0.0041163 * FourthInput + 0.00036635 * FourthInput ^ ThirdIndex + 0.000017677 * FourthInput ^ FourthIndex + 0.00000034298 * FourthInput ^ FifthIndex
 
-        ElseIf AppCore.AppHost.Settings.Power = "26" Then
+        ElseIf My.Settings.Power = "26" Then
             _slopeTable(FirstIndex) = 1.3859 - 0.016592 * FourthInput - 0.000133 * FourthInput ^ ThirdIndex - 0.0000023588 * FourthInput ^ FourthIndex - 0.000000054082 * FourthInput ^ FifthIndex
             _slopeTable(SecondIndex) = 1.1342 - 0.017781 * FourthInput - 0.00015112 * FourthInput ^ ThirdIndex - 0.0000033667 * FourthInput ^ FourthIndex - 0.0000001372 * FourthInput ^ FifthIndex
             _slopeTable(ThirdIndex) = 0.9307 - 0.017948 * FourthInput - 0.00020448 * FourthInput ^ ThirdIndex - 0.0000097835 * FourthInput ^ FourthIndex - 0.0000003133 * FourthInput ^ FifthIndex
@@ -354,7 +354,7 @@ Partial Public Class MainForm
             _curveB(FifthIndex) = 0.72741 + 0.0041526 * FourthInput + 0.00038137 * FourthInput ^ ThirdIndex + 0.000019047 * FourthInput ^ FourthIndex + 0.00000038107 * FourthInput ^ FifthIndex
 
 
-        ElseIf AppCore.AppHost.Settings.Power = "25" Then
+        ElseIf My.Settings.Power = "25" Then
             _slopeTable(FirstIndex) = 1.3746 - 0.01677 * FourthInput - 0.00013187 * FourthInput ^ ThirdIndex - 0.0000020791 * FourthInput ^ FourthIndex - 0.000000060323 * FourthInput ^ FifthIndex
             _slopeTable(SecondIndex) = 1.1246 - 0.017963 * FourthInput - 0.00015248 * FourthInput ^ ThirdIndex - 0.0000033296 * FourthInput ^ FourthIndex - 0.00000014683 * FourthInput ^ FifthIndex
             _slopeTable(ThirdIndex) = 0.92224 - 0.018025 * FourthInput - 0.00021194 * FourthInput ^ ThirdIndex - 0.000010168 * FourthInput ^ FourthIndex - 0.00000031642 * FourthInput ^ FifthIndex

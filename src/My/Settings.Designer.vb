@@ -2,13 +2,13 @@ Option Strict On
 Option Explicit On
 
 
-Namespace AppCore
+Namespace My
 <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "8.0.0.0"),  _
  Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
-Friend NotInheritable Class AppSettings
+Friend NotInheritable Class MySettings
     Inherits Global.System.Configuration.ApplicationSettingsBase
 
-    Private Shared defaultInstance As AppSettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New AppSettings()),AppSettings)
+    Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings()),MySettings)
 
     Private Shared addedHandler As Boolean
 
@@ -22,17 +22,17 @@ Friend NotInheritable Class AppSettings
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
     Private Shared Sub AutoSaveSettings(ByVal sender As Object, ByVal e As Global.System.EventArgs)
-        If FormRegistry.Application.SaveMySettingsOnExit Then
-            AppHost.Settings.Save()
+        If My.Application.SaveMySettingsOnExit Then
+            My.Settings.Save()
         End If
     End Sub
 
-    Public Shared ReadOnly Property [Default]() As AppSettings
+    Public Shared ReadOnly Property [Default]() As MySettings
         Get
             If Not addedHandler Then
                 SyncLock addedHandlerLockObject
                     If Not addedHandler Then
-                        AddHandler FormRegistry.Application.Shutdown, AddressOf AutoSaveSettings
+                        AddHandler My.Application.Shutdown, AddressOf AutoSaveSettings
                         addedHandler = True
                     End If
                 End SyncLock
@@ -262,4 +262,14 @@ Friend NotInheritable Class AppSettings
         End Set
     End Property
 End Class
+
+<Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
+Friend Module MySettingsProperty
+
+    Friend ReadOnly Property Settings() As MySettings
+        Get
+            Return MySettings.Default
+        End Get
+    End Property
+End Module
 End Namespace
