@@ -51,7 +51,7 @@ Public Class CalculationTests
     <InlineData(80, 278.198, 212.7708, 1.5072)>
     Public Sub StepSimulationShiftsTheTablesForTheLevel(ByVal level As Single, ByVal angle0 As Double, ByVal angle4 As Double, ByVal slope0 As Double)
         NewFormAt("40", level)
-        Invoke(Form, "StepSimulation")
+        Invoke(Form, "RunFirstModel")
         Assert.Equal(angle0, Table("_angleBuffer")(0), 3)
         Assert.Equal(angle4, Table("_angleBuffer")(4), 3)
         Assert.Equal(slope0, Table("_slopeTable")(0), 5)
@@ -68,7 +68,7 @@ Public Class CalculationTests
     <InlineData(60, 61.0832, 7.705)>
     Public Sub ComputeCoefficients2ShiftsTheAnglesByItsOwnBands(ByVal level As Single, ByVal angle0 As Double, ByVal angle9 As Double)
         NewFormAt("40", level)
-        Invoke(Form, "ComputeCoefficients2")
+        Invoke(Form, "RunFifthModel")
         Assert.Equal(angle0, Table("_angleBuffer")(0), 3)
         Assert.Equal(angle9, Table("_angleBuffer")(9), 3)
     End Sub
@@ -76,13 +76,13 @@ Public Class CalculationTests
     <Fact>
     Public Sub PowerOutsideTheFitsKeepsTheTables()
         NewFormAt("40", 100)
-        Invoke(Form, "StepSimulation")
+        Invoke(Form, "RunFirstModel")
         Dim angles As Single() = CType(Table("_angleBuffer").Clone(), Single())
         Dim rates As Single() = CType(Table("_rateTable").Clone(), Single())
 
         My.Settings.Power = "41"
         Form.FourthInput = 5
-        Invoke(Form, "StepSimulation")
+        Invoke(Form, "RunFirstModel")
         Assert.Equal(angles, Table("_angleBuffer"))
         Assert.Equal(rates, Table("_rateTable"))
     End Sub
@@ -91,7 +91,7 @@ Public Class CalculationTests
     Public Sub MidpointSlotsAreTheMeansOfTheirNeighbours()
         NewFormAt("40", 100)
         Form.FourthInput = 3
-        Invoke(Form, "AdvanceState")
+        Invoke(Form, "RunSecondModel")
         For Each curve As Single() In {Table("_curveA"), Table("_curveB")}
             Assert.NotEqual(0!, curve(0))
             Assert.Equal((curve(0) + curve(2)) / 2, curve(1), 6)

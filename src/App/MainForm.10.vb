@@ -13,7 +13,7 @@ Partial Public Class MainForm
     ''' then steps through the sections. Each table is first rebuilt from its polynomial, so calling
     ''' this again does not stack the flow-level shift on top of an earlier one.
     ''' </summary>
-    Private Sub ComputeCoefficients2()
+    Private Sub RunFifthModel()
         ' Each entry is a polynomial in FourthInput, and the exponents come from the index fields.
         ' Entries further down the table carry more terms.
         _angleBuffer(FirstIndex) = 88.364 - 1.0747 * FourthInput - 0.017376 * Math.Pow(FourthInput, ThirdIndex)
@@ -254,7 +254,7 @@ Partial Public Class MainForm
 
                     For i As Integer = FirstIndex To FourthIndex
                         ' A factor of 0.2 means the entries are taken as 5 apart on the lookup
-                        ' axis, not 10 as in ComputeCoefficients2.
+                        ' axis, not 10 as in RunFifthModel.
                         _gradientX(i) = (curve(i) - curve(i + SecondIndex)) * 0.2
                         _gradientY(i) = (slopes(i) - slopes(i + SecondIndex)) * 0.2
                     Next
@@ -589,17 +589,17 @@ Partial Public Class MainForm
             InitialScale = ProjectX(BaseAngle)
         End If
 
-        StepSimulation()
+        RunFirstModel()
         _labelSix.Text = Format(_intermediateX, "0.00") & " / " & Format(_gapDistance, "0.00")
-        AdvanceState()
+        RunSecondModel()
         _labelSeven.Text = Format(_intermediateX, "0.00") & " / " & Format(_gapDistance, "0.00")
-        UpdateResults()
-        UpdateCoefficients()
+        FillThirdModelAngles()
+        RunThirdModel()
         _labelEight.Text = Format(_intermediateX, "0.00") & " / " & Format(_gapDistance, "0.00")
-        CalculateResults()
-        ComputeCoefficients()
+        FillFourthModelAngles()
+        RunFourthModel()
         _labelNine.Text = Format(_intermediateX, "0.00") & " / " & Format(_gapDistance, "0.00")
-        ComputeCoefficients2()
+        RunFifthModel()
         _labelTen.Text = Format(_intermediateX, "0.00") & " / " & Format(_gapDistance, "0.00")
     End Sub
 

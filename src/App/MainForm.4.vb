@@ -8,7 +8,7 @@ Partial Public Class MainForm
     ''' and only then calls RunSimulation. Each step reads what the one before it wrote, so the
     ''' order matters.
     ''' </summary>
-    Private Sub StepSimulation()
+    Private Sub RunFirstModel()
         ' Only Power values 25 through 40 have a Case, and each Case matches that exact value.
         ' There is no Case Else, so any other value fills nothing. The tables then keep whatever
         ' they held before this call, and the averaging and level shift below still run on those

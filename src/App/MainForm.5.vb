@@ -9,7 +9,7 @@ Partial Public Class MainForm
     ''' matches a case, each call recomputes every entry from the polynomials first, so the shift
     ''' does not pile up across calls.
     ''' </summary>
-    Private Sub AdvanceState()
+    Private Sub RunSecondModel()
         Dim i As Integer
         ' Only Power values 25 through 40 have a case. Any other value matches nothing, so no
         ' array is rewritten and the level shift below is applied again on top of whatever the

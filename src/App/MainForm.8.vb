@@ -8,7 +8,7 @@ Partial Public Class MainForm
     ''' current level and reruns the simulation. Each step reads what the one before it wrote, so
     ''' the order must stay as it is.
     ''' </summary>
-    Private Sub UpdateCoefficients()
+    Private Sub RunThirdModel()
         Dim i As Integer
         Dim j As Integer
         ' Every whole Power value from 25 through 40 has its own case, and only those values
@@ -369,11 +369,11 @@ Partial Public Class MainForm
                 _curveB(FifthIndex)=0.7233 + 0.0041879*FourthInput + 0.00042698*FourthInput^ThirdIndex + 0.000020866*FourthInput^FourthIndex - 0.00000048018*FourthInput^FifthIndex - 0.000000085047*FourthInput^SixthIndex - 0.0000000021363*FourthInput^SeventhIndex
 
         End Select
-        ' Restarting _angleBuffer from _levelsA on every call keeps the level adjustments below
-        ' from piling up across calls. This copy has to happen before the level Select, which
+        ' Restarting _angleBuffer from _thirdModelAngles on every call keeps the level adjustments
+        ' below from piling up across calls. This copy has to happen before the level Select, which
         ' subtracts from _angleBuffer in place.
         For j = FirstIndex To FifthIndex
-            _angleBuffer(j)=_levelsA(j)
+            _angleBuffer(j)=_thirdModelAngles(j)
         Next j
         ' The polynomials give _curveA and _curveB only at First, Third and Fifth; Second and
         ' Fourth are the means of their neighbours, so 0.74 and 0.76 give 0.75. These lines depend
@@ -388,9 +388,9 @@ Partial Public Class MainForm
         ' sees levels at or above _breakpoint3 but below _breakpoint1. If _breakpoint3 is not
         ' below _breakpoint1, the middle branch can never run.
         Select Case _currentLevel
-            ' The default level leaves _angleBuffer as the copy of _levelsA and _slopeTable as
-            ' fitted. Every other branch scales by (_defaultValue - _currentLevel), which would be
-            ' zero here anyway.
+            ' The default level leaves _angleBuffer as the copy of _thirdModelAngles and _slopeTable
+            ' as fitted. Every other branch scales by (_defaultValue - _currentLevel), which would
+            ' be zero here anyway.
             Case _defaultValue
             ' At or above _breakpoint1 the angle correction uses _curveA alone. The factor
             ' (_defaultValue - _currentLevel) is positive below the default and negative above it.

@@ -12,7 +12,7 @@ Partial Public Class MainForm
     ''' copy, the midpoints, the level shift and the simulation still run in that case. Nothing here
     ''' bounds FourthInput, and the higher powers grow quickly for inputs far from zero.
     ''' </summary>
-    Private Sub ComputeCoefficients()
+    Private Sub RunFourthModel()
 
         ' Every branch has to write the same entries: all five of _slopeTable and _rateTable, and
         ' the first, third and fifth of _curveA and _curveB. An entry left out of one branch keeps
@@ -379,11 +379,11 @@ Partial Public Class MainForm
 
         End If
 
-        ' The buffer is refreshed from Results on every call before the level adjustment. The
-        ' shifts below therefore start from Results each time, not from the previous call's
-        ' adjusted buffer. The copy runs even when no Power branch matched.
+        ' The buffer is refreshed from _fourthModelAngles on every call before the level adjustment.
+        ' The shifts below therefore start from _fourthModelAngles each time, not from the previous
+        ' call's adjusted buffer. The copy runs even when no Power branch matched.
         For i = FirstIndex To FifthIndex Step 1
-            _angleBuffer(i) = Results(i)
+            _angleBuffer(i) = _fourthModelAngles(i)
         Next
 
         ' Only the first, third and fifth entries of _curveA and _curveB come from the

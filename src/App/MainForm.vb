@@ -592,8 +592,8 @@ Partial Class MainForm
     Private _curveC(9) As Single
     Private _curveD(9) As Single
 
-    Private _levelsA(4) As Single
-    Private Results(4) As Single
+    Private _thirdModelAngles(4) As Single
+    Private _fourthModelAngles(4) As Single
     Private _levelsC(4) As Single
     Private _levelsD(4) As Single
     Private _levelsE(4) As Single
