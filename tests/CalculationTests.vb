@@ -21,7 +21,7 @@ Public Class CalculationTests
     <Fact>
     Public Sub TypingTheInputsFillsTheFiveResults()
         Form = ShowBehindCheck()
-        Form._modeComboBox.SelectedItem = "40"
+        Form._powerComboBox.SelectedItem = "40"
         Form._textBoxOne.Text = "100"
         Form._textBoxTwo.Text = "30"
         Form._textBoxThree.Text = "250"
@@ -33,7 +33,7 @@ Public Class CalculationTests
         Next
         Assert.True(rows.Distinct().Count() > 1)
 
-        Form._modeComboBox.SelectedItem = "30"
+        Form._powerComboBox.SelectedItem = "30"
         Assert.Equal("30", My.Settings.Power)
         Dim after As String() = ResultRows()
         For i As Integer = 0 To 3
@@ -147,7 +147,7 @@ Public Class CalculationTests
     <Fact>
     Public Sub Angle360SwapsTheInitialAngleAndScale()
         Form = New App.MainForm()
-        Form._modeComboBox.SelectedItem = "40"
+        Form._powerComboBox.SelectedItem = "40"
         Form._textBoxOne.Text = "2"
         Form._textBoxTwo.Text = "30"
         Assert.Equal(Math.Sqrt(3), Form.InitialAngle, 4)

@@ -29,7 +29,7 @@ Public Class MainFormTests
         My.Settings.c5 = "True"
         Form = ShowBehindCheck()
 
-        Assert.Equal("30", Form._modeComboBox.SelectedItem)
+        Assert.Equal("30", Form._powerComboBox.SelectedItem)
         Assert.Equal("5", Form._zoomComboBox.SelectedItem)
         Assert.Equal("3.5", Form._distanceTextBox.Text)
         Assert.True(Form._naviGapMenuItem.Checked)

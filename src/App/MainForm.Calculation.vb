@@ -409,11 +409,9 @@ Partial Public Class MainForm
         ' The arctangent comes back in degrees and is turned into radians again before Cos.
         offsetTerm = (scaled * (SecondIndex - Cos(ArcTangentDegrees(_gapDistance, value) / 180 * PI))) ^ _exponent
         angleDelta = _baseOffset - (_captureIndex - Abs(ArcTangentDegrees(_gapDistance, value))) * _exponent
-        Dim result As Single
         ' gap and offsetTerm are combined with the angle angleDelta in the shape of the law of
         ' cosines, using ThirdIndex and _exponent as the powers.
-        result = StartValue - (((gap) ^ ThirdIndex + (offsetTerm) ^ ThirdIndex - ThirdIndex * gap * offsetTerm * Cos(angleDelta / 180 * PI)) ^ _exponent)
-        Return result
+        Return StartValue - (((gap) ^ ThirdIndex + (offsetTerm) ^ ThirdIndex - ThirdIndex * gap * offsetTerm * Cos(angleDelta / 180 * PI)) ^ _exponent)
     End Function
 
 #Region "特性图"
@@ -573,8 +571,8 @@ Partial Public Class MainForm
     ''' Reads the five input boxes and the Power box, runs the five models in turn and writes each
     ''' one's result into its own Results label.
     ''' </summary>
-    Private Sub OnInputChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _textBoxOne.TextChanged, _textBoxTwo.TextChanged, _textBoxThree.TextChanged, _textBoxFour.TextChanged, _textBoxFive.TextChanged, _modeComboBox.SelectedIndexChanged
-        My.Settings.Power = _modeComboBox.Text
+    Private Sub OnInputChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _textBoxOne.TextChanged, _textBoxTwo.TextChanged, _textBoxThree.TextChanged, _textBoxFour.TextChanged, _textBoxFive.TextChanged, _powerComboBox.SelectedIndexChanged
+        My.Settings.Power = _powerComboBox.Text
         FirstInput = ParseNumberOrZero(_textBoxOne.Text)
         BaseAngle = ParseNumberOrZero(_textBoxTwo.Text)
         StartValue = ParseNumberOrZero(_textBoxThree.Text)
@@ -608,12 +606,12 @@ Partial Public Class MainForm
         ' The overlays are repositioned on every tick, and Nothing is passed because the handler
         ' ignores its arguments here.
         PositionOverlays(Nothing, Nothing)
-        _endY += 1
+        _tickCount += 1
         ' The caption is restored on every fifth tick, so a status message stays visible for five
         ' timer intervals.
-        If _endY = 5 Then
+        If _tickCount = 5 Then
             _groupOne.Text = "Situation"
-            _endY = 0
+            _tickCount = 0
         End If
     End Sub
 

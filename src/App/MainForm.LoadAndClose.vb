@@ -128,13 +128,13 @@ Partial Public Class MainForm
 
     Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Text = Application.ProductVersion.ToString
+        Text = Application.ProductVersion
 
         ' Overlays are positioned before the saved values are loaded.
         Call PositionOverlays(Nothing, Nothing)
         LoadSavedSettings()
 
-        _modeComboBox.SelectedItem = My.Settings.Power
+        _powerComboBox.SelectedItem = My.Settings.Power
         _zoomComboBox.SelectedItem = "7"
 
         ' The form sees key presses before the focused control does.
@@ -153,7 +153,7 @@ Partial Public Class MainForm
 
 
         ' These saved values replace the selections made above.
-        _modeComboBox.SelectedItem = My.Settings.Power
+        _powerComboBox.SelectedItem = My.Settings.Power
         _zoomComboBox.SelectedItem = My.Settings.Spin
         _naviGapMenuItem.Checked = CBool(My.Settings.c1)
         _rulerMenuItem.Checked = CBool(My.Settings.c2)

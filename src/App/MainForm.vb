@@ -64,8 +64,8 @@ Partial Class MainForm
         Me._labelFifteen = New System.Windows.Forms.Label()
         Me._labelThirteen = New System.Windows.Forms.Label()
         Me._pictureBox1 = New System.Windows.Forms.PictureBox()
-        Me._rulerContextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
-        Me._modeComboBox = New System.Windows.Forms.ToolStripComboBox()
+        Me._contextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
+        Me._powerComboBox = New System.Windows.Forms.ToolStripComboBox()
         Me._zoomComboBox = New System.Windows.Forms.ToolStripComboBox()
         Me._menuSeparatorOne = New System.Windows.Forms.ToolStripSeparator()
         Me._rulerMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -83,7 +83,7 @@ Partial Class MainForm
         Me._groupOne.SuspendLayout()
         Me._unitsGroup.SuspendLayout()
         Me._groupBox4.SuspendLayout()
-        Me._rulerContextMenu.SuspendLayout()
+        Me._contextMenu.SuspendLayout()
         CType(Me._pictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -324,17 +324,17 @@ Partial Class MainForm
         Me._pictureBox1.Size = New System.Drawing.Size(82, 20)
         Me._pictureBox1.TabStop = False
         '
-        '_rulerContextMenu
+        '_contextMenu
         '
-        Me._rulerContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._modeComboBox, Me._zoomComboBox, Me._menuSeparatorOne, Me._rulerMenuItem, Me._distanceTextBox, Me._menuSeparatorTwo, Me._naviGapMenuItem, Me._naviSpMenuItem, Me._gapBoxMenuItem, Me._angle360MenuItem, Me._menuSeparatorThree, Me._captureFolderMenuItem, Me._scanQueueMenuItem, Me._fffMenuItem})
-        Me._rulerContextMenu.Name = "_rulerContextMenu"
-        Me._rulerContextMenu.Size = New System.Drawing.Size(181, 300)
+        Me._contextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._powerComboBox, Me._zoomComboBox, Me._menuSeparatorOne, Me._rulerMenuItem, Me._distanceTextBox, Me._menuSeparatorTwo, Me._naviGapMenuItem, Me._naviSpMenuItem, Me._gapBoxMenuItem, Me._angle360MenuItem, Me._menuSeparatorThree, Me._captureFolderMenuItem, Me._scanQueueMenuItem, Me._fffMenuItem})
+        Me._contextMenu.Name = "_contextMenu"
+        Me._contextMenu.Size = New System.Drawing.Size(181, 300)
         '
-        '_modeComboBox
+        '_powerComboBox
         '
-        Me._modeComboBox.Items.AddRange(New Object() {"25", "26", "27", "28", "29", "30", "31", "32", "33", "34", "35", "36", "37", "38", "39", "40"})
-        Me._modeComboBox.Name = "_modeComboBox"
-        Me._modeComboBox.Size = New System.Drawing.Size(121, 20)
+        Me._powerComboBox.Items.AddRange(New Object() {"25", "26", "27", "28", "29", "30", "31", "32", "33", "34", "35", "36", "37", "38", "39", "40"})
+        Me._powerComboBox.Name = "_powerComboBox"
+        Me._powerComboBox.Size = New System.Drawing.Size(121, 20)
         '
         '_zoomComboBox
         '
@@ -424,7 +424,7 @@ Partial Class MainForm
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(294, 452)
-        Me.ContextMenuStrip = Me._rulerContextMenu
+        Me.ContextMenuStrip = Me._contextMenu
         Me.Controls.Add(Me._pictureBox1)
         Me.Controls.Add(Me._labelThirteen)
         Me.Controls.Add(Me._groupBox4)
@@ -438,8 +438,8 @@ Partial Class MainForm
         Me._unitsGroup.PerformLayout()
         Me._groupBox4.ResumeLayout(False)
         Me._groupBox4.PerformLayout()
-        Me._rulerContextMenu.ResumeLayout(False)
-        Me._rulerContextMenu.PerformLayout()
+        Me._contextMenu.ResumeLayout(False)
+        Me._contextMenu.PerformLayout()
         CType(Me._pictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
@@ -448,7 +448,7 @@ Partial Class MainForm
 
     Friend WithEvents _menuSeparatorThree As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _pictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents _modeComboBox As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents _powerComboBox As System.Windows.Forms.ToolStripComboBox
     Friend WithEvents _gapBoxMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _groupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents _radioButton3 As System.Windows.Forms.RadioButton
@@ -459,7 +459,7 @@ Partial Class MainForm
     Friend WithEvents _labelSeven As System.Windows.Forms.Label
     Friend WithEvents _labelNine As System.Windows.Forms.Label
     Friend WithEvents _labelTwelve As System.Windows.Forms.Label
-    Friend WithEvents _rulerContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents _contextMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents _zoomComboBox As System.Windows.Forms.ToolStripComboBox
     Friend WithEvents _menuSeparatorOne As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _rulerMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -547,7 +547,7 @@ Partial Class MainForm
     Private _markerX As Integer
     Private _markerY As Integer
     Private _endX As Integer
-    Private _endY As Integer
+    Private _tickCount As Integer
     Friend FirstInput As Single
     Friend BaseAngle As Single
     Friend _currentValue As Single
