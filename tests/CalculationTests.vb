@@ -49,7 +49,7 @@ Public Class CalculationTests
     <InlineData(97, 292.53374, 227.36157, 1.5327)>
     <InlineData(89, 285.901892, 220.604, 1.5207)>
     <InlineData(80, 278.198, 212.7708, 1.5072)>
-    Public Sub StepSimulationShiftsTheTablesForTheLevel(ByVal level As Single, ByVal angle0 As Double, ByVal angle4 As Double, ByVal slope0 As Double)
+    Public Sub FirstModelShiftsTheTablesForTheLevel(ByVal level As Single, ByVal angle0 As Double, ByVal angle4 As Double, ByVal slope0 As Double)
         NewFormAt("40", level)
         Invoke(Form, "RunFirstModel")
         Assert.Equal(angle0, Table("_angleBuffer")(0), 3)
@@ -66,7 +66,7 @@ Public Class CalculationTests
     <InlineData(80, 75.3625, 10.135)>
     <InlineData(70, 68.23235, 8.915)>
     <InlineData(60, 61.0832, 7.705)>
-    Public Sub ComputeCoefficients2ShiftsTheAnglesByItsOwnBands(ByVal level As Single, ByVal angle0 As Double, ByVal angle9 As Double)
+    Public Sub FifthModelShiftsTheAnglesByItsOwnBands(ByVal level As Single, ByVal angle0 As Double, ByVal angle9 As Double)
         NewFormAt("40", level)
         Invoke(Form, "RunFifthModel")
         Assert.Equal(angle0, Table("_angleBuffer")(0), 3)
